@@ -16,7 +16,7 @@ Public MustInherit Class Activity
     Public Function GetActivityIdsInRange(ByVal dateStart As Date, ByVal dateEnd As Date) As Object()
         Dim queryText As String = EncodedStringTable.pv
         ' The query parameters follow the query text as alternating name and value pairs.
-        Return CSDatabase.GetScalarList(Of Object)(queryText, EncodedStringTable.ᣒᙃ, AppHelpers.ᡪ(dateStart), EncodedStringTable.ᣔᙃ, AppHelpers.ᡨ(dateEnd))
+        Return CSDatabase.GetScalarList(Of Object)(queryText, EncodedStringTable.ᣒᙃ, AppHelpers.FormatStartDate(dateStart), EncodedStringTable.ᣔᙃ, AppHelpers.FormatEndDate(dateEnd))
     End Function
 
     ''' <summary>

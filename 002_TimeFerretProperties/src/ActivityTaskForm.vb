@@ -70,7 +70,7 @@ Public Class ActivityTaskForm
         kpdgvTask.Rows.Clear()
         Dim tasks = TaskRecord.List()
         For Each task As TaskRecord In tasks
-            kpdgvTask.Rows.Add(New Object() {task.ID, task.Name})
+            kpdgvTask.Rows.Add(New Object() {task.TaskId, task.Name})
         Next
     End Sub
 
@@ -138,7 +138,7 @@ Public Class ActivityTaskForm
                     tmpTask.Save()
 
                     ' The ID is read only after Save(), so it belongs to the stored record.
-                    m_TaskId = tmpTask.ID
+                    m_TaskId = tmpTask.TaskId
                 Else
                     'Task already exists > Tooltip
                     AppHelpers.ShowTooltip(kprtxtbxTaskname, EncodedStringTable.TasknameAlreadyUsedTitle, kprtxtbxTaskname.Text & EncodedStringTable.TasknameAlreadyUsed, 0, -60, 3000)

@@ -214,8 +214,8 @@ Public Class ErrorReportForm
     End Sub
 
     ''' <summary>
-    ''' Completes the case-number request and starts the chained reads; allDone is set only by
-    ''' ReadCallBack.
+    ''' Completes the case-number request and starts the chained reads; allDone is set by
+    ''' ReadCallBack, or here when the request fails.
     ''' </summary>
     Private Sub GetResponseCallback(ByVal asynchronousResult As IAsyncResult)
 
@@ -233,7 +233,8 @@ Public Class ErrorReportForm
             runningLbl.Text = TheConst.API_CONTACTED
             Return
         Catch e As WebException
-            Throw e
+            errorHandler()
+            allDone.Set()
         End Try
 
     End Sub
@@ -253,7 +254,8 @@ Public Class ErrorReportForm
             runningLbl.Text = TheConst.REQUEST_SENT
             Return
         Catch e As WebException
-            Throw e
+            errorHandler()
+            allDone.Set()
         End Try
     End Sub
 

@@ -67,7 +67,7 @@ Module Program
 
 
         Catch ex As Exception
-            AppHelpers.ᢎ(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
+            AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
             Exit Sub
         End Try
 

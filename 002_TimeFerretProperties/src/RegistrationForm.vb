@@ -79,8 +79,8 @@ Partial Public Class RegistrationForm
 
     ' Use the entered serial number to verify license and login
     Private Sub buttonRun_Click(sender As Object, e As EventArgs)
-        Dim userName As String = textBoxKey.Text
-        Dim userKey As String = textBoxUser.Text
+        Dim userName As String = textBoxUser.Text
+        Dim userKey As String = textBoxKey.Text
         ' Both fields must be non-blank after trimming, but the untrimmed text is what gets
         ' verified.
         If userName.Trim.Length = 0 Then

@@ -57,7 +57,8 @@ Public MustInherit Class TaskRecord
 
 		Return CSDatabase.RunQuery(Of UsageQueries.QueryResultUsage)(sqlQuery, _
 											 EncodedStringTable.SingleTaskUsageStartParam, start, _
-											 EncodedStringTable.SingleTaskUsageEndParam, ender)
+											 EncodedStringTable.SingleTaskUsageEndParam, ender, _
+											 EncodedStringTable.SingleTaskUsageTaskParam, task)
 	End Function
 
 	Public Function GetActivityTaskUsageBetween(ByVal dateStart As Date, ByVal dateEnd As Date, ByVal activityID As Integer, ByVal taskID As Integer) As UsageQueries.QueryResultUsage()

@@ -120,7 +120,7 @@ Public Class UsageReport
             resultBuilder.Append(EncodedStringTable.ᠲ)
 
             resultBuilder.Append(EncodedStringTable.ᡂ)
-            resultBuilder.Append(String.Format(EncodedStringTable.ᡄ, AppHelpers.ᡦ(item.TimeInSeconds)))
+            resultBuilder.Append(String.Format(EncodedStringTable.ᡄ, AppHelpers.GetHoursFromSeconds(item.TimeInSeconds)))
             resultBuilder.Append(EncodedStringTable.ᡆ)
 
             resultBuilder.Append(EncodedStringTable.ᡈ)

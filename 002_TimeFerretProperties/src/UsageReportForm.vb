@@ -44,7 +44,7 @@ Public Class UsageReportForm
   ' Fills the time frame list and sets the default dates
   Private Sub LoadNewProgramUsage(ByVal mode As AppHelpers.ProgramScope, ByVal programIDs As Int32())
     Try
-      AppHelpers.XtraFill(Me.TimeFrame)
+      AppHelpers.PopulateComboBox(Me.TimeFrame)
       ' Assigning SelectedItem raises SelectedIndexChanged, so the first load of today's usage
       ' happens here, and only if the list holds this text.
       Me.TimeFrame.SelectedItem = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Day
@@ -317,7 +317,7 @@ Public Class UsageReportForm
       If Me.KryptonDateTimePicker1.Value > Me.KryptonDateTimePicker2.Value Then
         ' The tip is always anchored to the From picker, whichever picker changed. Returning here
         ' leaves the previous results on screen.
-        AppHelpers.ShowBalloonTip(Me.KryptonDateTimePicker1, Language.From_LanguageFile_In_Views_Process_Usage_for_InvalidDateRange, message, 100, -10, 3000)
+        AppHelpers.ShowTooltip(Me.KryptonDateTimePicker1, Language.From_LanguageFile_In_Views_Process_Usage_for_InvalidDateRange, message, 100, -10, 3000)
         Return
       End If
       LoadProcessUsage(Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_BetweenSpecifiedDates, _programIDs)

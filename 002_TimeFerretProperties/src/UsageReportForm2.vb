@@ -20,7 +20,7 @@ Partial Public Class UsageReportForm2
             ' Load event.
             UsageReportForm2_Load(Me.programViewType)
         Catch ex As Exception
-            AppHelpers.HandleException(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
+            AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
         End Try
     End Sub
 
@@ -114,7 +114,7 @@ Partial Public Class UsageReportForm2
             Dim chartingEngine As New UsageChart(graphingData, UsageChart.ViewType.Task_Usage)
             chartingEngine.Draw(Me.zedGraphControl2, EncodedStringTable.TaskValueLabel, EncodedStringTable.TaskUsageLabel, EncodedStringTable.TaskChartTitle, UsageChart.ChartType.Line_Chart)
 
-            AppHelpers.InitializeLineChartBasedOnApplicationInformation(Me.zedGraphControl2, Me.splitContainer1.Panel2.Height, Me.splitContainer1.Panel2.Width)
+            AppHelpers.ChartResize(Me.zedGraphControl2, Me.splitContainer1.Panel2.Height, Me.splitContainer1.Panel2.Width)
 
             Me.zedGraphControl2.AxisChange()
             Me.zedGraphControl2.Invalidate()
@@ -170,7 +170,7 @@ Partial Public Class UsageReportForm2
             chartingEngine.Draw(Me.zedGraphControl2, EncodedStringTable.LineActivityValueLabel, EncodedStringTable.LineActivityChartTitle, EncodedStringTable.LineActivityChartXLabel, UsageChart.ChartType.Line_Chart)
         End If
         ' Sizing runs after Draw and uses the current size of the lower panel.
-        AppHelpers.InitializeLineChartBasedOnApplicationInformation(Me.zedGraphControl2, Me.splitContainer1.Panel2.Height, Me.splitContainer1.Panel2.Width)
+        AppHelpers.ChartResize(Me.zedGraphControl2, Me.splitContainer1.Panel2.Height, Me.splitContainer1.Panel2.Width)
 
         ' AxisChange rescales the axes to the new curves before Invalidate repaints. Without it
         ' the axes keep their old scale.
@@ -225,7 +225,7 @@ Partial Public Class UsageReportForm2
             Me.dgvTaskValueUsage.SelectAll()
             Me.LoadActivityLineChart(ValueConverter.ToText(Me.comboBoxRange.SelectedItem))
         Catch ex As Exception
-            AppHelpers.HandleException(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
+            AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
         End Try
     End Sub
 
@@ -233,7 +233,7 @@ Partial Public Class UsageReportForm2
         Try
             PickerValue_Changed(EncodedStringTable.StartPickerChanged, Me.kryptonLabel1)
         Catch ex As Exception
-            AppHelpers.HandleException(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
+            AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
         End Try
     End Sub
 
@@ -241,7 +241,7 @@ Partial Public Class UsageReportForm2
         Try
             PickerValue_Changed(EncodedStringTable.EndPickerChanged, Me.kryptonLabel1)
         Catch ex As Exception
-            AppHelpers.HandleException(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
+            AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
         End Try
     End Sub
 
@@ -323,7 +323,7 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange1(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.GetUserName()
+        Dim userName As String = AppHelpers.CreatePrintTitle()
         ' Each range has its own app setting for the report location, resolved through
         ' GetResourceLocation.
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey1)
@@ -331,7 +331,7 @@ Partial Public Class UsageReportForm2
         Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet1, userName, reportPath)
         Dim fileName As String = report.GenerateReport()
 
-        AppHelpers.OpenExcelWithFilename(fileName)
+        AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub PrintTaskUsageForRange2()
@@ -348,13 +348,13 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange2(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.GetUserName()
+        Dim userName As String = AppHelpers.CreatePrintTitle()
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey2)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
         Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet2, userName, reportPath)
         Dim fileName As String = report.GenerateReport()
 
-        AppHelpers.OpenExcelWithFilename(fileName)
+        AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub PrintTaskUsageForRange3()
@@ -371,13 +371,13 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange3(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.GetUserName()
+        Dim userName As String = AppHelpers.CreatePrintTitle()
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey3)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
         Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet3, userName, reportPath)
         Dim fileName As String = report.GenerateReport()
 
-        AppHelpers.OpenExcelWithFilename(fileName)
+        AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub PrintTaskUsageForRange4()
@@ -395,13 +395,13 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange4(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.GetUserName()
+        Dim userName As String = AppHelpers.CreatePrintTitle()
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey4)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
         Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet4, userName, reportPath)
         Dim fileName As String = report.GenerateReport()
 
-        AppHelpers.OpenExcelWithFilename(fileName)
+        AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub ButtonPrint_Click(ByVal sender As Object, ByVal e As EventArgs)
@@ -434,7 +434,7 @@ Partial Public Class UsageReportForm2
                 End If
             End If
         Catch ex As Exception
-            AppHelpers.HandleException(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
+            AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
         End Try
     End Sub
 

@@ -14,7 +14,7 @@ Public Class UsageSeries
         Points = New PointPairList
 
         For Each usage As UsageQueries.QueryResultUsage In usageList
-            Points.Add(New PointPair(usage.TimeLastUsed.ToOADate(), AppHelpers.ᡦ(usage.TimeInSeconds)))
+            Points.Add(New PointPair(usage.TimeLastUsed.ToOADate(), AppHelpers.GetHoursFromSeconds(usage.TimeInSeconds)))
         Next
     End Sub
 End Class

@@ -1,0 +1,17 @@
+Public Class AppHelpersTests
+
+    <Fact>
+    Public Sub DateBoundsCoverTheWholeDayAsTheRowsStoreTimes()
+        Dim day As New Date(2026, 3, 4, 15, 16, 17)
+        Assert.Equal("2026-03-04 00:00:00", AppHelpers.FormatStartDate(day))
+        Assert.Equal("2026-03-04 23:59:59", AppHelpers.FormatEndDate(day))
+    End Sub
+
+    <Fact>
+    Public Sub TimeTextsCountHoursAndDaysHoursMinutesSeconds()
+        Assert.Equal(1.5, AppHelpers.GetHoursFromSeconds(5400))
+        Assert.Equal("1d 2h 3m 4s", AppHelpers.ConvertToDHMS(93784))
+        Assert.Equal("0d 0h 0m 59s", AppHelpers.ConvertToDHMS(59))
+    End Sub
+
+End Class
