@@ -58,6 +58,7 @@ Public Class MainForm
         lstPrograms.DisplayMember = EncodedStringTable.Name
         lstPrograms.ValueMember = EncodedStringTable.ID
         lstPrograms.DataSource = ProgramUsedRecord.List()
+        lstPrograms.ClearSelected()
     End Sub
 
     ''' <summary>

@@ -94,6 +94,16 @@ Public Class KryptonLabel
         Values = New ContentValues(Me)
         AutoSize = True
     End Sub
+
+    ''' <summary>A multi-line label wraps its text within its parent.</summary>
+    Protected Overrides Sub OnCreateControl()
+        MyBase.OnCreateControl()
+        If StateNormal.ShortText.MultiLine = InheritBool.True AndAlso Parent IsNot Nothing Then
+            AutoSize = False
+            Dim width As Integer = Parent.ClientSize.Width - Left
+            Size = New Size(width, TextRenderer.MeasureText(Text, Font, New Size(width, 0), TextFormatFlags.WordBreak).Height)
+        End If
+    End Sub
 End Class
 
 ''' <summary>A label whose click raises LinkClicked as a plain EventHandler.</summary>
