@@ -18,7 +18,39 @@ Public Module TestSupport
 
     ''' <summary>A private field of a form, such as one of its controls.</summary>
     Public Function Field(Of T)(owner As Object, name As String) As T
-        Return CType(owner.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
+        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+        Return CType(If(owner.GetType().GetField(name, flags), owner.GetType().GetField("_" & name, flags)).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Clicks a control that has no PerformClick, such as a link label.</summary>
+    Public Sub Click(control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Adds a usage row as the main window writes them.</summary>
+    Public Function AddUsage(programId As Integer, activityId As Integer, taskId As Integer, seconds As Integer, lastUsed As DateTime) As UsageQueries
+        Dim usage As UsageQueries = UsageQueries.[New]()
+        usage.ProgramID = programId
+        usage.ActivityID = activityId
+        usage.TaskID = taskId
+        usage.TimeInSeconds = seconds
+        usage.TimeLastUsed = lastUsed.ToString("yyyy-MM-dd HH:mm:ss")
+        usage.Save()
+        Return usage
+    End Function
+
+    Public Function NewActivity(name As String) As Activity
+        Dim item As Activity = Activity.[New]()
+        item.Name = name
+        item.Save()
+        Return item
+    End Function
+
+    Public Function NewTask(name As String) As TaskRecord
+        Dim item As TaskRecord = TaskRecord.[New]()
+        item.Name = name
+        item.Save()
+        Return item
     End Function
 
     ''' <summary>Lets the forms handle their pending messages for a while.</summary>
@@ -57,3 +89,41 @@ Public Module TestSupport
         Return caption
     End Function
 End Module
+
+''' <summary>
+''' Base of the tests: error dialogs and update checks off unless a test turns them on, and a
+''' stand-in for xdg-open on PATH that records what the program hands to the system to open.
+''' </summary>
+Public MustInherit Class UiTest
+    Implements IDisposable
+
+    Protected Shared ReadOnly OpenedLog As String = Path.Combine(Path.GetTempPath(), "timeferret-opened.log")
+
+    Shared Sub New()
+        Dim bin As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "timeferret-bin")).FullName
+        File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & OpenedLog & "'" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(bin, "xdg-open")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+    End Sub
+
+    Protected Sub New()
+        Settings.Default.IsBugReportingEnabled = False
+        Settings.Default.IsAppRequestingUpdates = False
+        File.Delete(OpenedLog)
+    End Sub
+
+    ''' <summary>What was handed to the system to open so far, waiting a little for it.</summary>
+    Protected Function Opened() As String()
+        For attempt As Integer = 1 To 50
+            If File.Exists(OpenedLog) Then Return File.ReadAllLines(OpenedLog)
+            Pump(100)
+        Next
+        Return New String() {}
+    End Function
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            form.Dispose()
+        Next
+    End Sub
+End Class
