@@ -100,9 +100,13 @@ Public Module AppHelpers
         Return grid.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(row) ValueConverter.ToInt32(row.Cells(columnName).Value)).ToArray()
     End Function
 
-    ''' <summary>Opens the report file with the system's default program.</summary>
+    ''' <summary>Opens the report file with the system's default program (xdg-open on Unix).</summary>
     Public Sub DisplayPrintPreviewDialog(ByVal fileName As String)
-        Process.Start(fileName)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & fileName & """")
+        Else
+            Process.Start(fileName)
+        End If
     End Sub
 
 End Module

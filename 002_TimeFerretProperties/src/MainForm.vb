@@ -164,7 +164,7 @@ Public Class MainForm
     Private Sub UpdateDownloaded(ByVal updater As AppUpdater, ByVal e As AsyncCompletedEventArgs)
         If e.Error IsNot Nothing OrElse e.Cancelled Then Return
         AppUpdater.StartUpdaterProcess(Process.GetCurrentProcess().ProcessName, Application.StartupPath, updater.LocalFilePath)
-        Application.Exit()
+        BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
     End Sub
 
 End Class

@@ -7,6 +7,8 @@ Module Program
 
     <STAThread()> _
     Sub Main()
+        ' Under Mono, web request callbacks would otherwise wait for the UI thread that waits for them.
+        WindowsFormsSynchronizationContext.AutoInstall = False
         Try
             Dim aNewProgram As Boolean = True
             _currentMutex = New Mutex(False, AppDomain.CurrentDomain.FriendlyName _

@@ -100,6 +100,7 @@ Public MustInherit Class UiTest
     Protected Shared ReadOnly OpenedLog As String = Path.Combine(Path.GetTempPath(), "timeferret-opened.log")
 
     Shared Sub New()
+        WindowsFormsSynchronizationContext.AutoInstall = False
         Dim bin As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "timeferret-bin")).FullName
         File.WriteAllText(Path.Combine(bin, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & OpenedLog & "'" & vbLf)
         Process.Start("chmod", "+x " & Path.Combine(bin, "xdg-open")).WaitForExit()
@@ -107,18 +108,49 @@ Public MustInherit Class UiTest
     End Sub
 
     Protected Sub New()
+        Settings.Default.Reset()
         Settings.Default.IsBugReportingEnabled = False
         Settings.Default.IsAppRequestingUpdates = False
         File.Delete(OpenedLog)
     End Sub
 
-    ''' <summary>What was handed to the system to open so far, waiting a little for it.</summary>
-    Protected Function Opened() As String()
+    ''' <summary>
+    ''' Mono runs a URL handed to the system as a program found on PATH: this one records the URL.
+    ''' </summary>
+    Protected Shared Sub ExpectUrl(url As String)
+        Dim program As String = Path.Combine(Path.GetTempPath(), "timeferret-bin") & "/" & url
+        Directory.CreateDirectory(Path.GetDirectoryName(program))
+        File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo '" & url & "' >> '" & OpenedLog & "'" & vbLf)
+        Process.Start("chmod", "+x '" & program & "'").WaitForExit()
+    End Sub
+
+    ''' <summary>What was handed to the system to open, waiting a little for the expected count.</summary>
+    Protected Function Opened(Optional expected As Integer = 1) As String()
         For attempt As Integer = 1 To 50
-            If File.Exists(OpenedLog) Then Return File.ReadAllLines(OpenedLog)
+            If File.Exists(OpenedLog) AndAlso File.ReadAllLines(OpenedLog).Length >= expected Then Exit For
             Pump(100)
         Next
-        Return New String() {}
+        Return If(File.Exists(OpenedLog), File.ReadAllLines(OpenedLog), New String() {})
+    End Function
+
+    ''' <summary>The repository's folder, for the stand-ins in stubs/.</summary>
+    Protected Shared Function RepositoryPath(ParamArray parts As String()) As String
+        Return Path.GetFullPath(Path.Combine({AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."}.Concat(parts).ToArray()))
+    End Function
+
+    ''' <summary>Starts a helper process of the test's own and waits until its port answers.</summary>
+    Protected Shared Function StartServer(port As Integer, fileName As String, arguments As String, Optional folder As String = Nothing) As Process
+        Dim server As Process = Process.Start(New ProcessStartInfo(fileName, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = If(folder, Path.GetTempPath())})
+        For attempt As Integer = 1 To 100
+            Try
+                Using client As New Net.Sockets.TcpClient("127.0.0.1", port)
+                    Return server
+                End Using
+            Catch ex As Net.Sockets.SocketException
+                Threading.Thread.Sleep(100)
+            End Try
+        Next
+        Return server
     End Function
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
