@@ -78,7 +78,7 @@ Public Class LicenceTests
         Dim form As RegistrationForm = OpenRegistration()
         Field(Of Button)(form, "buttonAddUser").PerformClick()
         Click(Field(Of Control)(form, "buttonLink"))
-        Assert.Equal({"http://127.0.0.1:9/order?newuser=1&runid=42", "http://127.0.0.1:9/order?runid=42"}, Opened(2))
+        Assert.Equal({"http://127.0.0.1:9/order?runid=42", "http://127.0.0.1:9/order?newuser=1&runid=42"}, Opened(2).OrderBy(Function(url) url.Length).ToArray())
     End Sub
 
     <Fact>

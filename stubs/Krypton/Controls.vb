@@ -171,6 +171,16 @@ Public Class KryptonSplitContainer
         MyBase.Panel1.Controls.Add(Panel1)
         MyBase.Panel2.Controls.Add(Panel2)
     End Sub
+
+    ''' <summary>Zero, which Windows Forms refuses, leaves the thinnest splitter.</summary>
+    Public Shadows Property SplitterWidth As Integer
+        Get
+            Return MyBase.SplitterWidth
+        End Get
+        Set(value As Integer)
+            MyBase.SplitterWidth = Math.Max(1, value)
+        End Set
+    End Property
 End Class
 
 Public Class KryptonManager
