@@ -73,7 +73,7 @@ Public Module TestSupport
         Dim timer As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick,
             Sub()
-                Dim shown As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) Not before.Contains(f) AndAlso f.Visible)
+                Dim shown As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) Not before.Contains(f) AndAlso f.Visible AndAlso f.Modal)
                 If shown IsNot Nothing Then
                     timer.Stop()
                     caption = shown.Text
