@@ -71,6 +71,7 @@ Public Class ActivityTaskFormTests
         FreshDatabase()
         Dim dialog As ActivityTaskForm = OpenDialog()
         Click(dialog.kprbtnChangeActivities)
+        Assert.Equal(0, dialog.Controls.GetChildIndex(dialog.kppnlActivity))
         Dim grid As DataGridView = dialog.kpdgvActivity
         Assert.Equal(1, grid.Rows.Count)
 
@@ -97,6 +98,7 @@ Public Class ActivityTaskFormTests
         Assert.Equal(1, grid.Rows.Count)
 
         dialog.kprlblActivityCancel.PerformClick()
+        Assert.Equal(0, dialog.Controls.GetChildIndex(dialog.kppnlSetup))
         Assert.Equal(1, dialog.kprcbActivity.Items.Count)
         Assert.Equal("Deep work", dialog.kprcbActivity.Text)
     End Sub
