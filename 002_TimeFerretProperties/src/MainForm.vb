@@ -129,7 +129,7 @@ Public Class MainForm
     End Sub
 
     Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
-        If WindowState = FormWindowState.Minimized AndAlso Settings.Default.HideWhenMinimized Then
+        If WindowState = FormWindowState.Minimized AndAlso Settings.Default.HideWhenMinimized AndAlso Not trayIcon.Visible Then
             trayIcon.Visible = True
             Hide()
         End If
