@@ -1,7 +1,3 @@
-Imports System.Globalization
-Imports System.IO
-Imports ZedGraph
-
 ''' <summary>
 ''' Helpers shared by the forms: error handling, the date bounds the usage rows are compared with,
 ''' time texts, grid reads, the report folder and chart sizing.

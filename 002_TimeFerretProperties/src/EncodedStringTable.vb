@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The program's strings, each worked out from what its callers need: query texts and the
 ''' parameter names passed beside them, control and column names, messages and formats.

@@ -1,9 +1,3 @@
-Imports System.ComponentModel
-Imports System.Configuration
-Imports System.Globalization
-Imports System.IO
-Imports Activa.CoolStorage
-
 ''' <summary>
 ''' The main window: records the time of the program in front under the current activity and
 ''' task, lists the tracked programs and opens the activity dialog and the usage reports.

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>
 ''' Keeps one licence per company, product and version under HKEY_CURRENT_USER\Software.
 ''' </summary>

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports System.Net
-Imports System.Text
-
 ''' <summary>The state of one asynchronous request of ErrorReportForm, read in 1024-byte chunks.</summary>
 Public Class RequestState
     Public Request As HttpWebRequest

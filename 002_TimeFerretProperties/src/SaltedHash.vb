@@ -1,6 +1,3 @@
-Imports System.Security.Cryptography
-Imports System.Text
-
 ''' <summary>
 ''' Checks a key against a text: the key is Base64 of the hash of text + salt, followed by the
 ''' salt. A verified key leaves its salt, as text, in DecodedText.

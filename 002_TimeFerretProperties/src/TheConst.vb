@@ -1,5 +1,3 @@
-Imports System.Configuration
-
 ''' <summary>
 ''' ErrorReportForm's bug-tracker addresses and report texts. The tracker's base address is the
 ''' App.config setting BugTrackerURL.

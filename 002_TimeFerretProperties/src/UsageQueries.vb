@@ -1,5 +1,3 @@
-Imports Activa.CoolStorage
-
 ''' <summary>
 ''' One row of tracked time: a program with the activity and task current at that time, its
 ''' seconds and when it was last used ('yyyy-MM-dd HH:mm:ss'). Holds the program-usage queries.

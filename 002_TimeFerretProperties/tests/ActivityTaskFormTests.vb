@@ -1,5 +1,3 @@
-Imports Activa.CoolStorage
-
 Public Class ActivityTaskFormTests
     Inherits UiTest
 

@@ -1,5 +1,3 @@
-Imports Microsoft.Win32
-
 ''' <summary>The start's licence check, the registration dialog and LicenseManager's rules.</summary>
 Public Class LicenceTests
     Inherits UiTest

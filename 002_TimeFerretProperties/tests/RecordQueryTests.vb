@@ -1,5 +1,3 @@
-Imports Activa.CoolStorage
-
 ''' <summary>The record classes' queries, on usage rows across three days and outside them.</summary>
 Public Class RecordQueryTests
     Inherits UiTest

@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports System.Threading
-Imports Activa.CoolStorage
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>Shared steps of the tests: a fresh database, the form's controls, and dialogs.</summary>

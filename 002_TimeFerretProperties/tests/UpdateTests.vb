@@ -1,6 +1,3 @@
-Imports System.CodeDom.Compiler
-Imports System.Threading
-
 ''' <summary>AppUpdater against a static server of the test's own, and AutoUpdateEXE.</summary>
 Public Class UpdateTests
     Inherits UiTest

@@ -1,7 +1,3 @@
-Imports System.Reflection
-Imports Activa.CoolStorage
-Imports ZedGraph
-
 ''' <summary>Both report windows on usage rows of today, yesterday, 5 and 10 days ago.</summary>
 Public Class UsageReportTests
     Inherits UiTest

@@ -1,7 +1,5 @@
 ' Stand-in for Activa.CoolStorage, which no package registry serves: runs SQL on one SQLite file
 ' through Mono.Data.Sqlite, with @parameters passed to SQLite as they are.
-Imports System.Data
-Imports Mono.Data.Sqlite
 
 ''' <summary>Named parameters for a query.</summary>
 Public Class CSParameterCollection

@@ -1,7 +1,6 @@
 ' Stand-in for Activa.CoolStorage, which no package registry serves. Mapped classes are MustInherit
 ' with MustOverride properties; their concrete subclasses are emitted at run time, and every row
 ' is read and written through SQLite (Mono.Data.Sqlite).
-Imports System.Reflection.Emit
 
 ''' <summary>On a class, the table; on a property, the column (else the property's name).</summary>
 <AttributeUsage(AttributeTargets.Class Or AttributeTargets.Property)>
