@@ -3,7 +3,6 @@ Public Class ErrorReportTests
     Inherits UiTest
 
     Private ReadOnly Cases As String = Path.GetTempFileName()
-    Private Tracker As Process
 
     Private Function OpenReport() As ErrorReportForm
         Dim form As New ErrorReportForm(42, "TimeFerret", "1.2.3", "Unix 6.1", "Disk full", " at Save()")
@@ -16,13 +15,10 @@ Public Class ErrorReportTests
     <Fact>
     Public Sub AnErrorIsLoggedAndShownWithItsFullReportAndNotNowClosesIt()
         Settings.Default.IsBugReportingEnabled = True
-        Dim log As String = Path.Combine(AppHelpers.DataFolder(), "error.log")
-        File.AppendAllText(log, "")
-        Dim logged As Long = New FileInfo(log).Length
         Dim shown As ErrorReportForm = Nothing
         Dim summary As String = "", full As String = ""
 
-        AnswerModal(Sub() AppHelpers.ManageExceptions("Disk full", " at Save()", AppHelpers.LogLevel.ERROR),
+        Dim logged As String = LoggedDuring(Sub() AnswerModal(Sub() AppHelpers.ManageExceptions("Disk full", " at Save()", AppHelpers.LogLevel.ERROR),
                     Sub(form)
                         shown = CType(form, ErrorReportForm)
                         summary = Field(Of Control)(form, "bugReportLbl").Text
@@ -31,7 +27,7 @@ Public Class ErrorReportTests
                         full = Field(Of Control)(form, "bugReportTB").Text
                         Field(Of CheckBox)(form, "fullReportBtn").Checked = True
                         Field(Of Button)(form, "cancelBtn").PerformClick()
-                    End Sub)
+                    End Sub))
 
         Assert.Equal("Disk full", summary)
         For Each part As String In {"Disk full  at Save()", TheConst.CASE_IDENTIFIER & Settings.Default.RunID, TheConst.PRODUCT_NAME & "TimeFerret",
@@ -40,12 +36,12 @@ Public Class ErrorReportTests
         Next
         Assert.False(shown.Visible)
         Assert.False(shown.SkipSubmit)
-        Assert.Contains("ERROR Disk full", File.ReadAllText(log).Substring(CInt(logged)))
+        Assert.Contains("ERROR Disk full", logged)
     End Sub
 
     <Fact>
     Public Sub SendGetsACaseFromTheTrackerAndSubmitsTheReport()
-        Tracker = StartServer(18025, "python3", String.Format("""{0}"" --port 18025 --record ""{1}""", RepositoryPath("stubs", "bugtracker", "bugtracker.py"), Cases))
+        Helpers.Add(StartServer(18025, "python3", String.Format("""{0}"" --port 18025 --record ""{1}""", RepositoryPath("stubs", "bugtracker", "bugtracker.py"), Cases)))
         Dim form As ErrorReportForm = OpenReport()
 
         Field(Of Button)(form, "sendReportBtn").PerformClick()
@@ -66,14 +62,6 @@ Public Class ErrorReportTests
         Assert.Equal(TheConst.COULD_NOT_CASE, Field(Of Control)(form, "runningLbl").Text)
         Assert.False(Field(Of Button)(form, "sendReportBtn").Enabled)
         Assert.Equal("", File.ReadAllText(Cases))
-    End Sub
-
-    Public Overrides Sub Dispose()
-        If Tracker IsNot Nothing Then
-            Tracker.Kill()
-            Tracker.WaitForExit()
-        End If
-        MyBase.Dispose()
     End Sub
 
 End Class

@@ -19,14 +19,9 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub AStartWithThePlaceholderTrialKeyIsRefusedAndLogged()
-        Dim log As String = Path.Combine(AppHelpers.DataFolder(), "error.log")
-        File.AppendAllText(log, "")
-        Dim logged As Long = New FileInfo(log).Length
         Assert.Equal("YOUR_TRIAL_KEY", Settings.Default.TrialKey)
 
-        Program.Main()
-
-        Assert.Contains("Program.Main", File.ReadAllText(log).Substring(CInt(logged)))
+        Assert.Contains("Program.Main", LoggedDuring(AddressOf Program.Main))
         Assert.Empty(Application.OpenForms)
         Assert.Null(LicenseManager.GenerateKey(Application.CompanyName, Application.ProductName, Application.ProductVersion))
     End Sub

@@ -1,8 +1,6 @@
 Public Class MainFormTests
     Inherits UiTest
 
-    Private ReadOnly Helpers As New List(Of Process)
-
     ''' <summary>Starts an X client of the test's own, titled so that it can be focused.</summary>
     Private Sub StartClient(program As String, title As String)
         Helpers.Add(Process.Start(program, "-title " & title & " tracked"))
@@ -122,14 +120,6 @@ Public Class MainFormTests
         Assert.Equal("9.9.9", Settings.Default.NewVersion)
         Assert.Equal(DateTime.Today.AddDays(1), Settings.Default.NextVersionCheck)
         Assert.False(File.Exists(Path.Combine(Path.GetTempPath(), "TimeFerretSetup.exe")))
-    End Sub
-
-    Public Overrides Sub Dispose()
-        For Each helper As Process In Helpers
-            helper.Kill()
-            helper.WaitForExit()
-        Next
-        MyBase.Dispose()
     End Sub
 
 End Class

@@ -95,6 +95,9 @@ Public MustInherit Class UiTest
 
     Protected Shared ReadOnly OpenedLog As String = Path.Combine(Path.GetTempPath(), "timeferret-opened.log")
 
+    ''' <summary>Processes the test started (servers, X clients); ended when the test ends.</summary>
+    Protected ReadOnly Helpers As New List(Of Process)
+
     Shared Sub New()
         WindowsFormsSynchronizationContext.AutoInstall = False
         Dim bin As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "timeferret-bin")).FullName
@@ -149,7 +152,20 @@ Public MustInherit Class UiTest
         Return server
     End Function
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+    ''' <summary>What the program appended to its error log while the action ran.</summary>
+    Protected Shared Function LoggedDuring(action As Action) As String
+        Dim log As String = Path.Combine(AppHelpers.DataFolder(), "error.log")
+        File.AppendAllText(log, "")
+        Dim logged As Integer = CInt(New FileInfo(log).Length)
+        action()
+        Return File.ReadAllText(log).Substring(logged)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each helper As Process In Helpers
+            If Not helper.HasExited Then helper.Kill()
+            helper.WaitForExit()
+        Next
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             form.Dispose()
         Next

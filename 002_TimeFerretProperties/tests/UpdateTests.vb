@@ -6,7 +6,6 @@ Public Class UpdateTests
     Private ReadOnly Downloads As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "timeferret-downloads")).FullName
     Private ReadOnly Marker As String = Path.Combine(Path.GetTempPath(), "timeferret-update-ran")
     Private Const Url As String = "http://127.0.0.1:18026/"
-    Private ReadOnly Helpers As New List(Of Process)
 
     Public Sub New()
         File.Delete(Marker)
@@ -96,14 +95,6 @@ Public Class UpdateTests
         Assert.False(AppUpdater.IsNewerVersion("2.0.0", "1.9.9"))
         Assert.False(AppUpdater.IsNewerVersion("1.3.0", "1.2.9"))
         Assert.True(AppUpdater.IsNewerVersion("1.2.3", "1.2.10"))
-    End Sub
-
-    Public Overrides Sub Dispose()
-        For Each helper As Process In Helpers
-            If Not helper.HasExited Then helper.Kill()
-            helper.WaitForExit()
-        Next
-        MyBase.Dispose()
     End Sub
 
 End Class
