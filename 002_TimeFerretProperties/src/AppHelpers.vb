@@ -74,6 +74,10 @@ Public Module AppHelpers
     ''' <summary>Fits the chart to the panel below the grid.</summary>
     Public Sub ChartResize(ByVal graph As ZedGraphControl, ByVal height As Integer, ByVal width As Integer)
         graph.Size = New Size(width, height - graph.Top)
+        ' A pane set after the control last changed size keeps its default rectangle until laid out.
+        Using g As Graphics = graph.CreateGraphics()
+            graph.MasterPane.ReSize(g, graph.ClientRectangle)
+        End Using
     End Sub
 
     ''' <summary>Creates (when missing) and returns the folder the reports are written to.</summary>
@@ -96,7 +100,7 @@ Public Module AppHelpers
         Return grid.SelectedRows.Cast(Of DataGridViewRow)().Select(Function(row) ValueConverter.ToInt32(row.Cells(columnName).Value)).ToArray()
     End Function
 
-    ''' <summary>Opens the report file with the system's default program (xdg-open on Unix).</summary>
+    ''' <summary>Opens the report file or URL with the system's default program (xdg-open on Unix).</summary>
     Public Sub DisplayPrintPreviewDialog(ByVal fileName As String)
         If Environment.OSVersion.Platform = PlatformID.Unix Then
             Process.Start("xdg-open", """" & fileName & """")

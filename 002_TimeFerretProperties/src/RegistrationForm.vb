@@ -145,7 +145,7 @@ Partial Public Class RegistrationForm
         ' its own message. Other Win32 errors report that no browser was found.
         Dim msg As String = ""
         Try
-            System.Diagnostics.Process.Start(url)
+            AppHelpers.DisplayPrintPreviewDialog(url)
             msg = ""
         Catch ex As System.ComponentModel.Win32Exception
             If ex.ErrorCode = -2147467239 Then

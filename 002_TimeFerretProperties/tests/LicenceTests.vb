@@ -66,8 +66,6 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub NewUserAndTheOrderLinkOpenTheOrderPageWithTheRunId()
-        ExpectUrl("http://127.0.0.1:9/order?newuser=1&runid=42")
-        ExpectUrl("http://127.0.0.1:9/order?runid=42")
         Dim form As RegistrationForm = OpenRegistration()
         Field(Of Button)(form, "buttonAddUser").PerformClick()
         Click(Field(Of Control)(form, "buttonLink"))

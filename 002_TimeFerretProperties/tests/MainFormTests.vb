@@ -113,6 +113,7 @@ Public Class MainFormTests
         Settings.Default.IsAppRequestingUpdates = True
         Settings.Default.NextVersionCheck = DateTime.Today.AddDays(-1)
         Settings.Default.WebsiteURL = "http://127.0.0.1:18026/"
+        File.Delete(Path.Combine(Path.GetTempPath(), "TimeFerretSetup.exe"))
 
         Dim form As New MainForm()
         Assert.Equal("TimeFerret", AnswerModal(AddressOf form.Show, Sub(question) question.Close()))

@@ -113,16 +113,6 @@ Public MustInherit Class UiTest
         File.Delete(OpenedLog)
     End Sub
 
-    ''' <summary>
-    ''' Mono runs a URL handed to the system as a program found on PATH: this one records the URL.
-    ''' </summary>
-    Protected Shared Sub ExpectUrl(url As String)
-        Dim program As String = Path.Combine(Path.GetTempPath(), "timeferret-bin") & "/" & url
-        Directory.CreateDirectory(Path.GetDirectoryName(program))
-        File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo '" & url & "' >> '" & OpenedLog & "'" & vbLf)
-        Process.Start("chmod", "+x '" & program & "'").WaitForExit()
-    End Sub
-
     ''' <summary>What was handed to the system to open, waiting a little for the expected count.</summary>
     Protected Function Opened(Optional expected As Integer = 1) As String()
         For attempt As Integer = 1 To 50

@@ -55,6 +55,7 @@ Public Class UsageReportTests
 
         frame.SelectedIndex = 1
         Assert.Equal(AppHelpers.ConvertToDHMS(1060), Usage(grid, "program1"))
+        Assert.Equal(graph.ClientSize.Width, CInt(graph.GraphPane.Rect.Width))
         frame.SelectedIndex = 2
         Assert.Equal(AppHelpers.ConvertToDHMS(3060), Usage(grid, "program1"))
         frame.SelectedIndex = 3
@@ -133,6 +134,7 @@ Public Class UsageReportTests
 
         Field(Of ComboBox)(form, "comboBoxRange").SelectedIndex = 0
         Assert.Equal(1, activities.Rows.Count)
+        Assert.Equal(graph.ClientSize.Width, CInt(graph.GraphPane.Rect.Width))
         Assert.IsType(Of BarItem)(graph.GraphPane.CurveList.Single())
     End Sub
 
