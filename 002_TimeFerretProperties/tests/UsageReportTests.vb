@@ -22,10 +22,15 @@ Public Class UsageReportTests
         Return grid.Rows.Cast(Of DataGridViewRow)().Single(Function(row) CStr(row.Cells(nameColumn).Value) = name).Cells(nameColumn + 1).Value
     End Function
 
+    ''' <summary>A mouse click on the row's name, every row selected before it as after loading.</summary>
     Private Shared Sub CellClick(grid As DataGridView, rowIndex As Integer)
-        grid.ClearSelection()
-        grid.Rows(rowIndex).Selected = True
-        GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {New DataGridViewCellEventArgs(1, rowIndex)})
+        grid.SelectAll()
+        Dim cell As Rectangle = grid.GetCellDisplayRectangle(1, rowIndex, False)
+        Dim at As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2, 0)
+        For Each handler As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(grid, {at})
+        Next
+        Pump()
     End Sub
 
     Private Function PrintedReport() As String

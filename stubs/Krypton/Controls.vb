@@ -158,6 +158,14 @@ End Class
 Public Class KryptonDataGridView
     Inherits DataGridView
     Public StateCommon As New PaletteState
+
+    ''' <summary>
+    ''' Mono raises CellClick before the click moves the selection; deferred, it comes after the
+    ''' selection change, as the real control's does.
+    ''' </summary>
+    Protected Overrides Sub OnCellClick(e As DataGridViewCellEventArgs)
+        BeginInvoke(Sub() MyBase.OnCellClick(e))
+    End Sub
 End Class
 
 ''' <summary>Panel1 and Panel2 are KryptonPanels filling the split panels.</summary>
