@@ -16,10 +16,11 @@ namespace AutoUpdateEXE
                 {
                     foreach (Process process in closeIt)
                     {
-                        // Kill follows at once without waiting, so the window never gets time to
-                        // close on its own.
+                        // Kill follows at once, so the window never gets time to close on its own;
+                        // the update starts only once the process has exited and freed its files.
                         process.CloseMainWindow();
                         process.Kill();
+                        process.WaitForExit();
                     }
                 }
                 catch (Exception e)
