@@ -45,6 +45,7 @@ Public Class ActivityTaskForm
         kprcbActivity.DisplayMember = EncodedStringTable.Name
         kprcbActivity.ValueMember = EncodedStringTable.ID
         kprcbActivity.DataSource = activities
+        If selectedActivityID > -1 Then kprcbActivity.SelectedValue = selectedActivityID
     End Sub
 
     Private Sub Load_Activities(ByVal selectedActivityID As Integer)
@@ -64,6 +65,7 @@ Public Class ActivityTaskForm
         kprcbTask.DisplayMember = EncodedStringTable.TaskDisplayMember
         kprcbTask.ValueMember = EncodedStringTable.TaskValueMember
         kprcbTask.DataSource = tasks
+        If selectedTaskID > -1 Then kprcbTask.SelectedValue = selectedTaskID
     End Sub
 
     Private Sub Load_Tasks(ByVal selectedTaskID As Integer)

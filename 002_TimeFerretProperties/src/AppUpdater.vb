@@ -33,11 +33,12 @@ Public Class AppUpdater
         fileURL = fileURL & GetRunIDURLPart()
 
         Try
-            Dim client As New WebClient
-            client.Proxy.Credentials = CredentialCache.DefaultCredentials
-            Dim reader As System.IO.StreamReader = New System.IO.StreamReader(client.OpenRead(fileURL))
-            allText = reader.ReadToEnd()
-            reader.Close()
+            Using client As New WebClient
+                client.Proxy.Credentials = CredentialCache.DefaultCredentials
+                Using reader As System.IO.StreamReader = New System.IO.StreamReader(client.OpenRead(fileURL))
+                    allText = reader.ReadToEnd()
+                End Using
+            End Using
         Catch ex As Exception
             _ErrorMsg = EncodedStringTable.na & ex.Message
             _IsErrored = True
@@ -102,8 +103,8 @@ Public Class AppUpdater
         End If
         _LocalDownloadedFilePath = downloadFilePath
 
-        AddHandler _downloader.DownloadFileCompleted, New AsyncCompletedEventHandler(AddressOf OnAsyncCompleteEvent.Invoke)
-        AddHandler _downloader.DownloadProgressChanged, New DownloadProgressChangedEventHandler(AddressOf OnDownloadProgressChangedEvent.Invoke)
+        AddHandler _downloader.DownloadFileCompleted, Sub(sender, e) RaiseEvent OnAsyncComplete(sender, e)
+        AddHandler _downloader.DownloadProgressChanged, Sub(sender, e) RaiseEvent OnDownloadProgressChanged(sender, e)
         Dim fileURI As New Uri(targetPath & fileToDownload & GetRunIDURLPart())
         _downloader.DownloadFileAsync(fileURI, downloadFilePath)
     End Sub

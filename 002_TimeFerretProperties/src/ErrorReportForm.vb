@@ -167,13 +167,13 @@ Public Class ErrorReportForm
             xml.Append(TheConst.VERSION_IDENTIFIER & productVersion)
             xml.Append(TheConst.OS_NAME_IDENTIFIER & osVersion)
             ' The description text is sent under the user name identifier.
-            xml.Append(TheConst.USER_NAME_IDENTIFIER & descTB.Text) 'Not Get Windows Account
+            xml.Append(TheConst.USER_NAME_IDENTIFIER & Uri.EscapeDataString(descTB.Text)) 'Not Get Windows Account
             xml.Append(TheConst.END_DATE_IDENTIFIER)
-            xml.Append(TheConst.DESCRIPTION_IDENTIFIER & errMessage)
+            xml.Append(TheConst.DESCRIPTION_IDENTIFIER & Uri.EscapeDataString(errMessage))
 
             allDone = New ManualResetEvent(False)
-            ' The whole assembled text is the request URI, so every appended value becomes part of
-            ' it exactly as given.
+            ' The whole assembled text is the request URI; the description and the error message
+            ' are escaped so that their text stays one query value each.
             Dim request As HttpWebRequest = DirectCast(WebRequest.Create(xml.ToString()), HttpWebRequest)
 
             ' Create the state object.
@@ -195,7 +195,8 @@ Public Class ErrorReportForm
 
         Catch ex As Exception
             Dim message As String = ex.Message
-
+            ' Queued behind the status texts that the request callbacks posted.
+            BeginInvoke(New MethodInvoker(AddressOf errorHandler))
         End Try
 
     End Sub
@@ -230,10 +231,9 @@ Public Class ErrorReportForm
             streamItems.ResponseStream = streamResponse
             ' Begin reading the contents of the response.
             streamResponse.BeginRead(streamItems.BufferRead, 0, BUFFER_SIZE, AddressOf ReadCallBack, streamItems)
-            runningLbl.Text = TheConst.API_CONTACTED
+            runningLbl.BeginInvoke(New MethodInvoker(Sub() runningLbl.Text = TheConst.API_CONTACTED))
             Return
         Catch e As WebException
-            errorHandler()
             allDone.Set()
         End Try
 
@@ -251,10 +251,9 @@ Public Class ErrorReportForm
             streamItems.ResponseStream = streamResponse
             ' Begin reading the contents of the response.
             streamResponse.BeginRead(streamItems.BufferRead, 0, BUFFER_SIZE, AddressOf ReadCallBack, streamItems)
-            runningLbl.Text = TheConst.REQUEST_SENT
+            runningLbl.BeginInvoke(New MethodInvoker(Sub() runningLbl.Text = TheConst.REQUEST_SENT))
             Return
         Catch e As WebException
-            errorHandler()
             allDone.Set()
         End Try
     End Sub
@@ -287,10 +286,9 @@ Public Class ErrorReportForm
                 responseStream.Close()
             End If
         Catch e As WebException
-            Throw e
         End Try
-        ' This is reached only after the final zero-length read, since the non-empty branch
-        ' returns early.
+        ' This is reached after the final zero-length read, since the non-empty branch returns
+        ' early, or after a failed read.
         allDone.Set()
     End Sub
 

@@ -141,14 +141,14 @@ Partial Public Class RegistrationForm
     ''' <param name="url">Web address including the http:// prefix</param>
     ''' <returns>Empty string on success, otherwise an error message</returns>
     Public Shared Function OpenUrl(url As String) As String
-        ' Never throws; every exception becomes a message. Only the one Win32 error code passes
-        ' its own message. Other Win32 errors report that no browser was found.
+        ' Never throws; every exception becomes a message. A Win32 error with the E_FAIL code
+        ' passes its own message. Other Win32 errors report that no browser was found.
         Dim msg As String = ""
         Try
             AppHelpers.DisplayPrintPreviewDialog(url)
             msg = ""
         Catch ex As System.ComponentModel.Win32Exception
-            If ex.ErrorCode = -2147467239 Then
+            If ex.ErrorCode = -2147467259 Then
                 msg = ex.Message
             Else
                 msg = EncodedStringTable.BrowserNotFoundMessage

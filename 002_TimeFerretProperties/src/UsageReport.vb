@@ -40,7 +40,7 @@ Public Class UsageReport
         If (System.IO.Directory.Exists(reportPath) = True) Then
             Me.OutputFolder = reportPath
         Else
-            Return
+            Me.OutputFolder = System.IO.Directory.CreateDirectory(reportPath).FullName
         End If
 
         ' Hopefully the template path will exist as well

@@ -288,7 +288,7 @@ Partial Class UsageReportForm
         Me.Controls.Add(Me.KryptonSplitContainer1)
         Me.Controls.Add(Me.Panel1)
         Me.ProcessUsageHelpProvider.SetHelpKeyword(Me, "choosing-Process-Usage-daily-weekly-monthly.htm")
-        Me.ProcessUsageHelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.TopicId)
+        Me.ProcessUsageHelpProvider.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "Process_Usage"
         Me.ProcessUsageHelpProvider.SetShowHelp(Me, True)

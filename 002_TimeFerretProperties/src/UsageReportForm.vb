@@ -243,7 +243,7 @@ Public Class UsageReportForm
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
     Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
-    Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(beginOfMonth, now, Nothing)
+    Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(beginOfMonth, now, AppHelpers.GetIDsFromGrid(GridUsage))
     FillGridWithUsageAndCreateBarChart(usage, beginOfMonth, now)
 
     Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_MonthlyProcessUsage, printTitle, resource)

@@ -318,7 +318,7 @@ Partial Public Class UsageReportForm2
     End Sub
 
     Private Sub PrintActivityUsageForRange1()
-        PrintReportForRange1(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], AppHelpers.GetSelectedValueUsage(Me.dgvTaskUsage, EncodedStringTable.ActivityIdColumnPrint1)))
+        PrintReportForRange1(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.ActivityIdColumnPrint1)))
     End Sub
 
     Private Sub PrintReportForRange1(ByVal queryResults As UsageQueries.QueryResultUsage())
@@ -343,7 +343,7 @@ Partial Public Class UsageReportForm2
     End Sub
 
     Private Sub PrintActivityUsageForRange2()
-        PrintReportForRange2(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], AppHelpers.GetSelectedValueUsage(Me.dgvTaskUsage, EncodedStringTable.ActivityIdColumnPrint2)))
+        PrintReportForRange2(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.ActivityIdColumnPrint2)))
     End Sub
 
     Private Sub PrintReportForRange2(ByVal queryResults As UsageQueries.QueryResultUsage())
@@ -366,7 +366,7 @@ Partial Public Class UsageReportForm2
     End Sub
 
     Private Sub PrintActivityUsageForRange3()
-        PrintReportForRange3(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], AppHelpers.GetSelectedValueUsage(Me.dgvTaskUsage, EncodedStringTable.ActivityIdColumnPrint3)))
+        PrintReportForRange3(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.ActivityIdColumnPrint3)))
     End Sub
 
     Private Sub PrintReportForRange3(ByVal queryResults As UsageQueries.QueryResultUsage())
@@ -384,7 +384,7 @@ Partial Public Class UsageReportForm2
         Dim rowIndexes As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint4)
 
         If rowIndexes.Length = 1 Then
-            PrintReportForRange1(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes(0)))
+            PrintReportForRange4(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes(0)))
         End If
     End Sub
 

@@ -194,7 +194,7 @@ Public Class ValueConverter
     Public Shared Function ToDateTime(ByVal Value As Object, ByVal DefaultValue As Date) As Date
         Try
             If Value Is DBNull.Value OrElse Value Is Nothing Then Return DefaultValue
-            Return Date.Parse(Value.ToString)
+            Return Convert.ToDateTime(Value)
         Catch
             Return DefaultValue
         End Try

@@ -11,7 +11,7 @@ Public Class WindowInfo
     End Function
 
     <DllImport("user32.dll", EntryPoint:="GetWindowText", CharSet:=CharSet.Auto)> _
-    Public Shared Function GetWindowText(hwnd As IntPtr, lpString As String, cch As Integer) As Integer
+    Public Shared Function GetWindowText(hwnd As IntPtr, lpString As System.Text.StringBuilder, cch As Integer) As Integer
     End Function
 
     Public Shared Function GetProcessId(hwnd As IntPtr) As Integer
@@ -31,10 +31,10 @@ Public Class WindowInfo
             If hwnd.Equals(System.IntPtr.Zero) Then Return ""
 
             ' Allocate the string buffer first
-            Dim title As String = New String(Chr(0), 100)
-            Dim length As Integer = GetWindowText(hwnd, title, title.Length)
-            If length > 0 AndAlso length <= title.Length Then
-                Return title.Replace(EncodedStringTable.cj, "")
+            Dim title As New System.Text.StringBuilder(100)
+            Dim length As Integer = GetWindowText(hwnd, title, title.Capacity)
+            If length > 0 AndAlso length <= title.Capacity Then
+                Return title.ToString().Replace(EncodedStringTable.cj, "")
             Else
                 Return EncodedStringTable.ch
             End If

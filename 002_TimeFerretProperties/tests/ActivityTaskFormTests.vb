@@ -65,6 +65,28 @@ Public Class ActivityTaskFormTests
     End Sub
 
     <Fact>
+    Public Sub OkKeepsTheActivityAndTaskTheDialogWasOpenedWith()
+        FreshDatabase()
+        Dim coding As Activity = NewActivity("Coding")
+        NewTask("Review")
+        Dim plan As TaskRecord = NewTask("Plan")
+        Dim dialog As New ActivityTaskForm(coding.ID, -1)
+        dialog.Show()
+        Pump()
+        dialog.kprbtnOK.PerformClick()
+        Assert.Equal(coding.ID, dialog.ActivityId)
+
+        Dim taskActivity As Integer = Activity.List().Single(Function(a) a.Name = EncodedStringTable.NewActivity).ID
+        dialog = New ActivityTaskForm(taskActivity, plan.TaskId)
+        dialog.Show()
+        Pump()
+        Assert.True(dialog.gbNewTask.Visible)
+        dialog.kprbtnOK.PerformClick()
+        Assert.Equal(taskActivity, dialog.ActivityId)
+        Assert.Equal(plan.TaskId, dialog.TaskId)
+    End Sub
+
+    <Fact>
     Public Sub TheActivityPanelAddsRenamesDeletesAndBackReloadsTheCombo()
         FreshDatabase()
         Dim dialog As ActivityTaskForm = OpenDialog()

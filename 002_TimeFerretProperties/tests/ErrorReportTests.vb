@@ -8,7 +8,7 @@ Public Class ErrorReportTests
         Dim form As New ErrorReportForm(42, "TimeFerret", "1.2.3", "Unix 6.1", "Disk full", " at Save()")
         form.Show()
         Pump()
-        Field(Of TextBox)(form, "descTB").Text = "while saving"
+        Field(Of TextBox)(form, "descTB").Text = "while saving & closing #2"
         Return form
     End Function
 
@@ -44,11 +44,18 @@ Public Class ErrorReportTests
         Helpers.Add(StartServer(18025, "python3", String.Format("""{0}"" --port 18025 --record ""{1}""", RepositoryPath("stubs", "bugtracker", "bugtracker.py"), Cases)))
         Dim form As ErrorReportForm = OpenReport()
 
-        Field(Of Button)(form, "sendReportBtn").PerformClick()
+        ' The tracker's answers arrive on pool threads; the form must not touch its label from there.
+        Control.CheckForIllegalCrossThreadCalls = True
+        Try
+            Field(Of Button)(form, "sendReportBtn").PerformClick()
+            Pump()
+        Finally
+            Control.CheckForIllegalCrossThreadCalls = False
+        End Try
 
         Dim submitted As String = File.ReadAllText(Cases)
         For Each part As String In {"""case"": ""1""", """RunID"": ""42\nTimeFerret\n""", """Version"": ""1.2.3""", """OS"": ""Unix 6.1""",
-                                    """User"": ""while saving""", """Description"": ""Disk full"""}
+                                    """User"": ""while saving & closing #2""", """Description"": ""Disk full"""}
             Assert.Contains(part, submitted)
         Next
         Assert.Equal(TheConst.REQUEST_SENT, Field(Of Control)(form, "runningLbl").Text)

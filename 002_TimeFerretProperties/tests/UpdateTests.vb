@@ -45,8 +45,8 @@ Public Class UpdateTests
 
         Dim downloaded As New ManualResetEvent(False)
         AddHandler updater.OnAsyncComplete, Sub(sender, e) downloaded.Set()
-        AddHandler updater.OnDownloadProgressChanged, AddressOf updater.HandleDownloadProgress
         updater.UpdateIfNewer(Url, "AutoUpdate.txt", Downloads, "1.0.0")
+        AddHandler updater.OnDownloadProgressChanged, AddressOf updater.HandleDownloadProgress
         Assert.True(downloaded.WaitOne(30000))
         Assert.Equal(Path.Combine(Downloads, "update.exe"), updater.LocalFilePath)
 

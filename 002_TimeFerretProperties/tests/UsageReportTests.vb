@@ -83,6 +83,12 @@ Public Class UsageReportTests
         For i As Integer = 1 To 6
             Assert.Contains("<td>program" & i & "</td>", html)
         Next
+
+        ' A report folder that is not there yet is created.
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "timeferret-new-reports")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Dim report As New UsageReport(New GraphPane(), {}, "Usage", folder, AppHelpers.GetResourceLocation("ReportTemplate.html"))
+        Assert.Equal(folder, Path.GetDirectoryName(report.GenerateReport()))
     End Sub
 
     <Fact>
@@ -93,6 +99,11 @@ Public Class UsageReportTests
         Dim grid As DataGridView = Field(Of DataGridView)(form, "GridUsage")
         Assert.Equal({"program5", "program2"}, grid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) CStr(row.Cells(0).Value)).ToArray())
         Assert.True(Field(Of Control)(form, "GraphControl").Visible)
+        Field(Of ComboBox)(form, "TimeFrame").SelectedIndex = 2
+        Field(Of Button)(form, "KryptonButton2").PerformClick()
+        Dim html As String = PrintedReport()
+        Assert.Contains("<td>program5</td>", html)
+        Assert.DoesNotContain("<td>program1</td>", html)
 
         Dim empty As New UsageReportForm({999})
         empty.Show()
@@ -135,7 +146,14 @@ Public Class UsageReportTests
         CellClick(activities, activities.Rows.Cast(Of DataGridViewRow)().Single(Function(row) CStr(row.Cells(1).Value) = "Coding").Index)
         Assert.False(tasks.Visible)
         Field(Of Button)(form, "buttonPrint").PerformClick()
-        Assert.Contains("<td>Coding</td>", PrintedReport())
+        html = PrintedReport()
+        Assert.Contains("<td>Coding</td>", html)
+        Assert.DoesNotContain("<td>" & EncodedStringTable.TaskRowName & "</td>", html)
+
+        Field(Of ComboBox)(form, "comboBoxRange").SelectedIndex = 3
+        CellClick(activities, activities.Rows.Cast(Of DataGridViewRow)().Single(Function(row) CStr(row.Cells(1).Value) = EncodedStringTable.TaskRowName).Index)
+        Field(Of Button)(form, "buttonPrint").PerformClick()
+        Assert.Contains(EncodedStringTable.ReportSheet4, PrintedReport())
 
         Field(Of ComboBox)(form, "comboBoxRange").SelectedIndex = 0
         Assert.Equal(1, activities.Rows.Count)
