@@ -46,6 +46,7 @@ Public Class UpdateTests
         Dim downloaded As New ManualResetEvent(False)
         AddHandler updater.OnAsyncComplete, Sub(sender, e) downloaded.Set()
         updater.UpdateIfNewer(Url, "AutoUpdate.txt", Downloads, "1.0.0")
+        ' A client may subscribe to the progress only once the download runs.
         AddHandler updater.OnDownloadProgressChanged, AddressOf updater.HandleDownloadProgress
         Assert.True(downloaded.WaitOne(30000))
         Assert.Equal(Path.Combine(Downloads, "update.exe"), updater.LocalFilePath)
