@@ -52,8 +52,8 @@ Public MustInherit Class Activity
     ''' </summary>
     Public Function GetUsageForActivities(ByVal dateStart As Date, ByVal dateEnd As Date, ByVal activityIDList() As Integer) As UsageQueries.QueryResultUsage()
 
-        Dim idFilter As String = AppHelpers.ᡬ(activityIDList, EncodedStringTable.ᤂᙃ)
-        ' When ᡬ returns an empty string, the prefix is skipped and the query runs with no id
+        Dim idFilter As String = AppHelpers.JoinIDs(activityIDList, EncodedStringTable.ᤂᙃ)
+        ' When JoinIDs returns an empty string, the prefix is skipped and the query runs with no id
         ' filter between its two fragments.
         If idFilter.Length > 0 Then idFilter = EncodedStringTable.ᤄᙃ & idFilter
 

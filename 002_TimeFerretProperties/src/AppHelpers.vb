@@ -55,7 +55,7 @@ Public Module AppHelpers
     End Function
 
     ''' <summary>The ids joined with the separator; empty for Nothing or no ids.</summary>
-    Public Function ᡬ(ByVal ids As Integer(), ByVal separator As String) As String
+    Public Function JoinIDs(ByVal ids As Integer(), ByVal separator As String) As String
         If ids Is Nothing Then Return ""
         Return String.Join(separator, ids)
     End Function

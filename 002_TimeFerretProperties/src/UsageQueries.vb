@@ -42,7 +42,7 @@ Public MustInherit Class UsageQueries
     ''' <summary>One row per program used from the first day to the last: id, name, seconds, last use.</summary>
     Public Function FindAllInDateRangeGroupedByProcess(ByVal dateStart As Date, ByVal dateEnd As Date, ByVal programIDs As Integer()) As QueryResultUsage()
         Dim idList As String = Nothing
-        If programIDs IsNot Nothing Then idList = "," & AppHelpers.ᡬ(programIDs, ",") & ","
+        If programIDs IsNot Nothing Then idList = "," & AppHelpers.JoinIDs(programIDs, ",") & ","
         Return CSDatabase.RunQuery(Of QueryResultUsage)(UsageByProcessQuery, "@Start", AppHelpers.FormatStartDate(dateStart),
             "@End", AppHelpers.FormatEndDate(dateEnd), "@ProgramIDs", idList)
     End Function
