@@ -81,7 +81,7 @@ Public Module AppHelpers
     End Sub
 
     ''' <summary>Creates (when missing) and returns the folder the reports are written to.</summary>
-    Public Function CreatePrintTitle() As String
+    Public Function CreateReportFolder() As String
         Return Directory.CreateDirectory(Path.Combine(DataFolder(), "Reports")).FullName
     End Function
 

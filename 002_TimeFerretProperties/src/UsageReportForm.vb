@@ -203,7 +203,7 @@ Public Class UsageReportForm
   Private Sub DailyPieReport()
     Dim now As DateTime = DateTime.Now
     Me.GraphControl.GraphPane = New GraphPane()
-    Dim printTitle As String = AppHelpers.CreatePrintTitle()
+    Dim reportFolder As String = AppHelpers.CreateReportFolder()
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Pie_Graph))
 
     Dim paie As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
@@ -214,7 +214,7 @@ Public Class UsageReportForm
 
     ' The report reads GraphControl.GraphPane, so it must be built after the fill above has
     ' redrawn the chart.
-    Dim pie As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_TodaysProcessUsage, printTitle, resource)
+    Dim pie As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_TodaysProcessUsage, reportFolder, resource)
     Dim filePath As String = pie.GenerateReport()
     AppHelpers.DisplayPrintPreviewDialog(filePath)
   End Sub
@@ -223,14 +223,14 @@ Public Class UsageReportForm
     Dim now As DateTime = DateTime.Now
     Dim yesterday As DateTime = now.AddDays(-1)
     Me.GraphControl.GraphPane = New GraphPane()
-    Dim printTitle As String = AppHelpers.CreatePrintTitle()
+    Dim reportFolder As String = AppHelpers.CreateReportFolder()
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
     Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
     Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(yesterday, now, AppHelpers.GetIDsFromGrid(GridUsage))
     FillGridWithUsageAndCreateBarChart(usage, yesterday, now)
 
-    Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_WeeklyProcessUsage, printTitle, resource)
+    Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_WeeklyProcessUsage, reportFolder, resource)
     Dim filePath As String = bar.GenerateReport()
     AppHelpers.DisplayPrintPreviewDialog(filePath)
   End Sub
@@ -239,14 +239,14 @@ Public Class UsageReportForm
     Dim now As DateTime = DateTime.Now
     Dim beginOfMonth As DateTime = now.AddDays(-7)
     Me.GraphControl.GraphPane = New GraphPane()
-    Dim printTitle As String = AppHelpers.CreatePrintTitle()
+    Dim reportFolder As String = AppHelpers.CreateReportFolder()
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
     Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
     Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(beginOfMonth, now, AppHelpers.GetIDsFromGrid(GridUsage))
     FillGridWithUsageAndCreateBarChart(usage, beginOfMonth, now)
 
-    Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_MonthlyProcessUsage, printTitle, resource)
+    Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_MonthlyProcessUsage, reportFolder, resource)
     Dim filePath As String = bar.GenerateReport()
     AppHelpers.DisplayPrintPreviewDialog(filePath)
   End Sub
@@ -273,14 +273,14 @@ Public Class UsageReportForm
       ElseIf ValueConverter.ToText(Me.TimeFrame.SelectedItem, String.Empty) = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Month Then
         MonthlyBarReport()
       Else
-        Dim printTitle As String = AppHelpers.CreatePrintTitle()
+        Dim reportFolder As String = AppHelpers.CreateReportFolder()
         Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
         Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
         Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value, _programIDs)
         ' This branch does not redraw, so the report prints the chart exactly as it is currently
         ' shown.
-        Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, String.Format(Language.From_LanguageFile_In_Views_Process_Usage_for_BetweenBeginAndEndDatesProcessUsage, KryptonDateTimePicker1.Value.ToShortDateString(), KryptonDateTimePicker2.Value.ToShortDateString()), printTitle, resource)
+        Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, String.Format(Language.From_LanguageFile_In_Views_Process_Usage_for_BetweenBeginAndEndDatesProcessUsage, KryptonDateTimePicker1.Value.ToShortDateString(), KryptonDateTimePicker2.Value.ToShortDateString()), reportFolder, resource)
         Dim filePath As String = bar.GenerateReport()
         AppHelpers.DisplayPrintPreviewDialog(filePath)
       End If

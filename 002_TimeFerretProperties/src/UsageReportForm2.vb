@@ -323,12 +323,12 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange1(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.CreatePrintTitle()
+        Dim reportFolder As String = AppHelpers.CreateReportFolder()
         ' Each range has its own app setting for the report location, resolved through
         ' GetResourceLocation.
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey1)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet1, userName, reportPath)
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet1, reportFolder, reportPath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
@@ -348,10 +348,10 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange2(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.CreatePrintTitle()
+        Dim reportFolder As String = AppHelpers.CreateReportFolder()
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey2)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet2, userName, reportPath)
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet2, reportFolder, reportPath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
@@ -371,10 +371,10 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange3(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.CreatePrintTitle()
+        Dim reportFolder As String = AppHelpers.CreateReportFolder()
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey3)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet3, userName, reportPath)
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet3, reportFolder, reportPath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
@@ -395,10 +395,10 @@ Partial Public Class UsageReportForm2
 
     Private Sub PrintReportForRange4(ByVal queryResults As UsageQueries.QueryResultUsage())
         Dim displayStart As DateTime = DateTime.Now
-        Dim userName As String = AppHelpers.CreatePrintTitle()
+        Dim reportFolder As String = AppHelpers.CreateReportFolder()
         Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey4)
         Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet4, userName, reportPath)
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet4, reportFolder, reportPath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)

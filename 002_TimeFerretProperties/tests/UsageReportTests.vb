@@ -35,7 +35,7 @@ Public Class UsageReportTests
 
     Private Function PrintedReport() As String
         Dim report As String = Opened().Single()
-        Assert.Equal(AppHelpers.CreatePrintTitle(), Path.GetDirectoryName(report))
+        Assert.Equal(AppHelpers.CreateReportFolder(), Path.GetDirectoryName(report))
         Dim html As String = File.ReadAllText(report)
         Dim graph As String = html.Substring(html.IndexOf("<img src=""") + 10).Split(""""c)(0)
         Assert.True(File.Exists(graph))
