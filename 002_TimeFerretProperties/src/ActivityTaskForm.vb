@@ -24,7 +24,7 @@ Public Class ActivityTaskForm
         InitializeComponent()
     End Sub
 
-    Private Sub Load_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub ActivityTaskForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Load_Task(m_ActivityId, m_TaskId)
     End Sub
 

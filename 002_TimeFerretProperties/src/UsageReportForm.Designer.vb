@@ -293,8 +293,8 @@ Partial Class UsageReportForm
         Me.Name = "Process_Usage"
         Me.ProcessUsageHelpProvider.SetShowHelp(Me, True)
         Me.Text = "Process Usage ( Daily / Weekly / Monthly )"
-        AddHandler Me.Load, AddressOf Me.Form1_Load
-        AddHandler Me.Resize, AddressOf Me.Form1_Resize
+        AddHandler Me.Load, AddressOf Me.UsageReportForm_Load
+        AddHandler Me.Resize, AddressOf Me.UsageReportForm_Resize
         CType(Me.DatePanel, System.ComponentModel.ISupportInitialize).EndInit()
         Me.DatePanel.ResumeLayout(False)
         Me.DatePanel.PerformLayout()

@@ -36,7 +36,7 @@ Public Class UsageReportForm
 
 #Region "Event Handlers"
 
-  Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub UsageReportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
     LoadNewProgramUsage(_mode, _programIDs)
     Me.GridUsage.ClearSelection()
   End Sub
@@ -324,7 +324,7 @@ Public Class UsageReportForm
     End If
   End Sub
 
-  Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub UsageReportForm_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
   End Sub
 
   Private Sub GridUsage_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)

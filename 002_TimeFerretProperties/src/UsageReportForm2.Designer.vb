@@ -280,7 +280,7 @@ Partial Public Class UsageReportForm2
         Me.dateTimePickerEnd.Name = "dateTimePickerEnd"
         Me.dateTimePickerEnd.Size = New System.Drawing.Size(91, 20)
         Me.dateTimePickerEnd.TabIndex = 9
-        AddHandler Me.dateTimePickerEnd.ValueChanged, New System.EventHandler(AddressOf Me.PickerValue_Changed1)
+        AddHandler Me.dateTimePickerEnd.ValueChanged, New System.EventHandler(AddressOf Me.dateTimePickerEnd_ValueChanged)
         '
         'kryptonLabel2
         '
@@ -302,7 +302,7 @@ Partial Public Class UsageReportForm2
         Me.dateTimePickerStart.Name = "dateTimePickerStart"
         Me.dateTimePickerStart.Size = New System.Drawing.Size(90, 20)
         Me.dateTimePickerStart.TabIndex = 8
-        AddHandler Me.dateTimePickerStart.ValueChanged, New System.EventHandler(AddressOf Me.PickerValue_Changed)
+        AddHandler Me.dateTimePickerStart.ValueChanged, New System.EventHandler(AddressOf Me.dateTimePickerStart_ValueChanged)
         '
         'comboBoxRange
         '
@@ -313,7 +313,7 @@ Partial Public Class UsageReportForm2
         Me.comboBoxRange.Name = "comboBoxRange"
         Me.comboBoxRange.Size = New System.Drawing.Size(121, 22)
         Me.comboBoxRange.TabIndex = 3
-        AddHandler Me.comboBoxRange.SelectedIndexChanged, New System.EventHandler(AddressOf Me.ComboBox1_SelectedIndexChanged)
+        AddHandler Me.comboBoxRange.SelectedIndexChanged, New System.EventHandler(AddressOf Me.comboBoxRange_SelectedIndexChanged)
         '
         'toolTip1
         '

@@ -217,7 +217,7 @@ Partial Public Class UsageReportForm2
         End If
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub comboBoxRange_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
         Try
             ' The order matters: fill the grid, select every row, then chart, because the chart
             ' reads the grid's current selection.
@@ -229,7 +229,7 @@ Partial Public Class UsageReportForm2
         End Try
     End Sub
 
-    Private Sub PickerValue_Changed(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub dateTimePickerStart_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Try
             PickerValue_Changed(EncodedStringTable.StartPickerChanged, Me.kryptonLabel1)
         Catch ex As Exception
@@ -237,7 +237,7 @@ Partial Public Class UsageReportForm2
         End Try
     End Sub
 
-    Private Sub PickerValue_Changed1(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub dateTimePickerEnd_ValueChanged(ByVal sender As Object, ByVal e As EventArgs)
         Try
             PickerValue_Changed(EncodedStringTable.EndPickerChanged, Me.kryptonLabel1)
         Catch ex As Exception
