@@ -49,10 +49,10 @@ Public Class UsageReportForm
       ' happens here, and only if the list holds this text.
       Me.TimeFrame.SelectedItem = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Day
       Dim now As DateTime = DateTime.Now
-      Dim yest As DateTime = now.AddDays(-7)
+      Dim weekAgo As DateTime = now.AddDays(-7)
       ' The Day load has already disabled DatePanel, so these assignments do not trigger another
       ' load; they become the starting range for the specified-dates frame.
-      Me.KryptonDateTimePicker1.Value = yest
+      Me.KryptonDateTimePicker1.Value = weekAgo
       Me.KryptonDateTimePicker2.Value = now
     Catch ex As Exception
       AppHelpers.ManageExceptions(ex.Message, ex.StackTrace, AppHelpers.LogLevel.ERROR)
@@ -73,20 +73,20 @@ Public Class UsageReportForm
         Me.KryptonDateTimePicker1.Value = now
         Me.KryptonDateTimePicker2.Value = now
         usage = processUsage.FindAllOnDateGroupedByProcess(Me.KryptonDateTimePicker1.Value, _programIDs)
-        FillGridWithUsageAndCreateGraphPieChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
+        FillGridWithUsageAndCreateStackedBarChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
       ElseIf timeFrame = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Week Then
         Me.DatePanel.Enabled = False
         ' The Week frame covers the last 24 hours, the Month frame the last 7 days.
         Me.KryptonDateTimePicker1.Value = now.AddDays(-1)
         Me.KryptonDateTimePicker2.Value = now
         usage = processUsage.FindAllInDateRangeGroupedByProcess(Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value, _programIDs)
-        FillGridWithUsageAndCreateBarChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
+        FillGridWithUsageAndCreateLineChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
       ElseIf timeFrame = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Month Then
         Me.DatePanel.Enabled = False
         Me.KryptonDateTimePicker1.Value = now.AddDays(-7)
         Me.KryptonDateTimePicker2.Value = now
         usage = processUsage.FindAllInDateRangeGroupedByProcess(Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value, _programIDs)
-        FillGridWithUsageAndCreateBarChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
+        FillGridWithUsageAndCreateLineChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
       ElseIf timeFrame = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_BetweenSpecifiedDates Then
         Dim timeDifference As TimeSpan = Me.KryptonDateTimePicker2.Value.Subtract(Me.KryptonDateTimePicker1.Value)
         ' When To is an hour or more before From, nothing is reloaded, so the grid and chart keep
@@ -100,9 +100,9 @@ Public Class UsageReportForm
           ' Spans up to 23 hours get the minutes grid. For example, 08:00 to 20:00 is 12 hours; 30
           ' hours gets the bar/line view.
           If timeDifference.TotalHours <= 23 Then
-            FillGridWithUsageAndCreateGraphPieChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
+            FillGridWithUsageAndCreateStackedBarChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
           Else
-            FillGridWithUsageAndCreateBarChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
+            FillGridWithUsageAndCreateLineChart(usage, Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value)
           End If
         End If
       End If
@@ -112,14 +112,14 @@ Public Class UsageReportForm
   End Sub
 
   ' Used to dynamically set the UI for a single period display, with usage shown in minutes
-  Private Sub FillGridWithUsageAndCreateGraphPieChart(ByVal usage As UsageQueries.QueryResultUsage(), ByVal start As DateTime, ByVal [end] As DateTime)
+  Private Sub FillGridWithUsageAndCreateStackedBarChart(ByVal usage As UsageQueries.QueryResultUsage(), ByVal start As DateTime, ByVal [end] As DateTime)
     Try
       ' Rows are cleared first, so an empty or Nothing result leaves an empty grid with the chart
       ' hidden.
       Me.GridUsage.Rows.Clear()
       If usage IsNot Nothing AndAlso usage.Length > 0 Then
         ShowGraph()
-        Dim pies As List(Of UsageSeries) = New List(Of UsageSeries)()
+        Dim chartSeries As List(Of UsageSeries) = New List(Of UsageSeries)()
         Dim maxItems As Integer = 5
         Dim itemCount As Integer = 0
         For Each item As UsageQueries.QueryResultUsage In usage
@@ -132,14 +132,13 @@ Public Class UsageReportForm
           ' Every row goes into the grid, but only the first five in query order get a chart
           ' series, and each series runs its own query by name.
           If itemCount < maxItems Then
-            Dim pie As UsageSeries = New UsageSeries(Activa.CoolStorage.CSObject(Of UsageQueries).[New]().FindTotalTimeInDateRangeForName(start, [end], item.Name))
-            pie.SeriesName = item.Name
-            pies.Add(pie)
+            Dim series As UsageSeries = New UsageSeries(Activa.CoolStorage.CSObject(Of UsageQueries).[New]().FindTotalTimeInDateRangeForName(start, [end], item.Name))
+            series.SeriesName = item.Name
+            chartSeries.Add(series)
             itemCount += 1
           End If
         Next
-        Dim chart As UsageChart = New UsageChart(pies, UsageChart.ViewType.Program_Usage)
-        ' Despite the method name, this draws a stacked bar chart.
+        Dim chart As UsageChart = New UsageChart(chartSeries, UsageChart.ViewType.Program_Usage)
         chart.Draw(Me.GraphControl, Language.From_LanguageFile_In_Views_Process_Usage_for_GraphProcessUsage, Language.From_LanguageFile_In_Views_Process_Usage_for_ProcessName, Language.From_LanguageFile_In_Views_Process_Usage_for_Count, UsageChart.ChartType.Stacked_BarChart)
         AppHelpers.ChartResize(Me.GraphControl, Me.KryptonSplitContainer1.Panel2.Height, KryptonSplitContainer1.Panel2.Width)
         Me.GraphControl.AxisChange()
@@ -167,24 +166,24 @@ Public Class UsageReportForm
   End Sub
 
   ' Used to dynamically set the UI for a line chart based display
-  Private Sub FillGridWithUsageAndCreateBarChart(ByVal usage As UsageQueries.QueryResultUsage(), ByVal start As DateTime, ByVal [end] As DateTime)
+  Private Sub FillGridWithUsageAndCreateLineChart(ByVal usage As UsageQueries.QueryResultUsage(), ByVal start As DateTime, ByVal [end] As DateTime)
     Try
       Me.GridUsage.Rows.Clear()
       If usage IsNot Nothing AndAlso usage.Length > 0 Then
         ShowGraph()
-        Dim pies As List(Of UsageSeries) = New List(Of UsageSeries)()
+        Dim chartSeries As List(Of UsageSeries) = New List(Of UsageSeries)()
         Dim maxItems As Integer = 5
         Dim itemCount As Integer = 0
         For Each item As UsageQueries.QueryResultUsage In usage
           Me.GridUsage.Rows.Add(item.Name, AppHelpers.ConvertToDHMS(item.TimeInSeconds), item.TimeLastUsed, item.ID)
           If itemCount < maxItems Then
-            Dim pie As UsageSeries = New UsageSeries(Activa.CoolStorage.CSObject(Of UsageQueries).[New]().FindTotalTimeInDateRangeForName(start, [end], item.Name))
-            pie.SeriesName = item.Name
-            pies.Add(pie)
+            Dim series As UsageSeries = New UsageSeries(Activa.CoolStorage.CSObject(Of UsageQueries).[New]().FindTotalTimeInDateRangeForName(start, [end], item.Name))
+            series.SeriesName = item.Name
+            chartSeries.Add(series)
             itemCount += 1
           End If
         Next
-        Dim chart As UsageChart = New UsageChart(pies, UsageChart.ViewType.Program_Usage)
+        Dim chart As UsageChart = New UsageChart(chartSeries, UsageChart.ViewType.Program_Usage)
         chart.Draw(Me.GraphControl, "", "", "", UsageChart.ChartType.Line_Chart)
         AppHelpers.ChartResize(Me.GraphControl, Me.KryptonSplitContainer1.Panel2.Height, KryptonSplitContainer1.Panel2.Width)
         Me.GraphControl.AxisChange()
@@ -200,54 +199,54 @@ Public Class UsageReportForm
 
 #Region "General Reports"
 
-  Private Sub DailyPieReport()
+  Private Sub DailyBarReport()
     Dim now As DateTime = DateTime.Now
     Me.GraphControl.GraphPane = New GraphPane()
     Dim reportFolder As String = AppHelpers.CreateReportFolder()
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Pie_Graph))
 
-    Dim paie As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
+    Dim processUsage As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
     ' The IDs come from the rows currently in the grid, and the grid is then refilled from this
     ' result.
-    Dim usage As UsageQueries.QueryResultUsage() = paie.FindAllInDateRangeGroupedByProcess(now, now, AppHelpers.GetIDsFromGrid(GridUsage))
-    FillGridWithUsageAndCreateGraphPieChart(usage, now, now)
+    Dim usage As UsageQueries.QueryResultUsage() = processUsage.FindAllInDateRangeGroupedByProcess(now, now, AppHelpers.GetIDsFromGrid(GridUsage))
+    FillGridWithUsageAndCreateStackedBarChart(usage, now, now)
 
     ' The report reads GraphControl.GraphPane, so it must be built after the fill above has
     ' redrawn the chart.
-    Dim pie As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_TodaysProcessUsage, reportFolder, resource)
-    Dim filePath As String = pie.GenerateReport()
+    Dim report As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_TodaysProcessUsage, reportFolder, resource)
+    Dim filePath As String = report.GenerateReport()
     AppHelpers.DisplayPrintPreviewDialog(filePath)
   End Sub
 
-  Private Sub WeeklyBarReport()
+  Private Sub WeeklyLineReport()
     Dim now As DateTime = DateTime.Now
     Dim yesterday As DateTime = now.AddDays(-1)
     Me.GraphControl.GraphPane = New GraphPane()
     Dim reportFolder As String = AppHelpers.CreateReportFolder()
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
-    Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
-    Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(yesterday, now, AppHelpers.GetIDsFromGrid(GridUsage))
-    FillGridWithUsageAndCreateBarChart(usage, yesterday, now)
+    Dim processUsage As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
+    Dim usage As UsageQueries.QueryResultUsage() = processUsage.FindAllInDateRangeGroupedByProcess(yesterday, now, AppHelpers.GetIDsFromGrid(GridUsage))
+    FillGridWithUsageAndCreateLineChart(usage, yesterday, now)
 
-    Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_WeeklyProcessUsage, reportFolder, resource)
-    Dim filePath As String = bar.GenerateReport()
+    Dim report As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_WeeklyProcessUsage, reportFolder, resource)
+    Dim filePath As String = report.GenerateReport()
     AppHelpers.DisplayPrintPreviewDialog(filePath)
   End Sub
 
-  Private Sub MonthlyBarReport()
+  Private Sub MonthlyLineReport()
     Dim now As DateTime = DateTime.Now
-    Dim beginOfMonth As DateTime = now.AddDays(-7)
+    Dim weekAgo As DateTime = now.AddDays(-7)
     Me.GraphControl.GraphPane = New GraphPane()
     Dim reportFolder As String = AppHelpers.CreateReportFolder()
     Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
-    Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
-    Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(beginOfMonth, now, AppHelpers.GetIDsFromGrid(GridUsage))
-    FillGridWithUsageAndCreateBarChart(usage, beginOfMonth, now)
+    Dim processUsage As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
+    Dim usage As UsageQueries.QueryResultUsage() = processUsage.FindAllInDateRangeGroupedByProcess(weekAgo, now, AppHelpers.GetIDsFromGrid(GridUsage))
+    FillGridWithUsageAndCreateLineChart(usage, weekAgo, now)
 
-    Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_MonthlyProcessUsage, reportFolder, resource)
-    Dim filePath As String = bar.GenerateReport()
+    Dim report As UsageReport = New UsageReport(GraphControl.GraphPane, usage, Language.From_LanguageFile_In_Views_Process_Usage_for_MonthlyProcessUsage, reportFolder, resource)
+    Dim filePath As String = report.GenerateReport()
     AppHelpers.DisplayPrintPreviewDialog(filePath)
   End Sub
 
@@ -267,21 +266,21 @@ Public Class UsageReportForm
       ' The report is chosen by the selected item's text. Any other text, including the
       ' specified-dates frame, falls to the last branch.
       If ValueConverter.ToText(Me.TimeFrame.SelectedItem, String.Empty) = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Day Then
-        DailyPieReport()
+        DailyBarReport()
       ElseIf ValueConverter.ToText(Me.TimeFrame.SelectedItem, String.Empty) = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Week Then
-        WeeklyBarReport()
+        WeeklyLineReport()
       ElseIf ValueConverter.ToText(Me.TimeFrame.SelectedItem, String.Empty) = Language.From_LanguageFile_In_Views_Process_Usage_for_TimeFrame_Month Then
-        MonthlyBarReport()
+        MonthlyLineReport()
       Else
         Dim reportFolder As String = AppHelpers.CreateReportFolder()
         Dim resource As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(Language.From_Resources_In_UI_StartsWith_Resource_Key_images_Folder_for_Print_Usage_In_Bar_Graph))
 
-        Dim usager As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
-        Dim usage As UsageQueries.QueryResultUsage() = usager.FindAllInDateRangeGroupedByProcess(Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value, _programIDs)
+        Dim processUsage As UsageQueries = Activa.CoolStorage.CSObject(Of UsageQueries).[New]()
+        Dim usage As UsageQueries.QueryResultUsage() = processUsage.FindAllInDateRangeGroupedByProcess(Me.KryptonDateTimePicker1.Value, Me.KryptonDateTimePicker2.Value, _programIDs)
         ' This branch does not redraw, so the report prints the chart exactly as it is currently
         ' shown.
-        Dim bar As UsageReport = New UsageReport(GraphControl.GraphPane, usage, String.Format(Language.From_LanguageFile_In_Views_Process_Usage_for_BetweenBeginAndEndDatesProcessUsage, KryptonDateTimePicker1.Value.ToShortDateString(), KryptonDateTimePicker2.Value.ToShortDateString()), reportFolder, resource)
-        Dim filePath As String = bar.GenerateReport()
+        Dim report As UsageReport = New UsageReport(GraphControl.GraphPane, usage, String.Format(Language.From_LanguageFile_In_Views_Process_Usage_for_BetweenBeginAndEndDatesProcessUsage, KryptonDateTimePicker1.Value.ToShortDateString(), KryptonDateTimePicker2.Value.ToShortDateString()), reportFolder, resource)
+        Dim filePath As String = report.GenerateReport()
         AppHelpers.DisplayPrintPreviewDialog(filePath)
       End If
     Catch ex As Exception
