@@ -37,16 +37,16 @@ Partial Public Class UsageReportForm2
         Me.dgvTaskValueUsage.SelectAll()
     End Sub
 
-    Private Sub LoadLineChart(ByVal taskID As Int32, ByVal valueID As String)
+    Private Sub LoadLineChart(ByVal taskID As Int32, ByVal rangeType As String)
         Me.dgvTaskUsage.Visible = True
 
-        LoadDataGridView(taskID, -1, valueID)
+        LoadDataGridView(taskID, -1, rangeType)
 
         ' LoadLineChart draws one series per selected row, so the rows are selected after the grid
         ' is filled and before the chart is built.
         Me.dgvTaskUsage.SelectAll()
 
-        LoadLineChart(taskID, -1, valueID)
+        LoadLineChart(taskID, -1, rangeType)
     End Sub
 
     ''' <summary>
@@ -268,11 +268,9 @@ Partial Public Class UsageReportForm2
         End If
 
         Dim selectedTaskRow As DataGridViewRow = Me.dgvTaskValueUsage.SelectedRows.Item(0)
-        Dim selectedusageRow As DataGridViewRow = Me.dgvTaskUsage.SelectedRows.Item(0)
         ' The task ID comes from the hidden first column of the first selected row, and becomes -1
         ' when it cannot be converted.
         Dim taskID As Int32 = ValueConverter.ToInt32(selectedTaskRow.Cells.Item(0).Value, -1)
-        Dim dataGridViewCellID As Int32 = ValueConverter.ToInt32(selectedusageRow.Cells.Item(0).Value, -1)
 
         LoadLineChart(taskID, -1, Me.comboBoxRange.Text)
     End Sub
@@ -310,10 +308,10 @@ Partial Public Class UsageReportForm2
     Private Sub PrintTaskUsageForRange1()
         ' The report is produced only when exactly one ID is selected. Otherwise the click does
         ' nothing.
-        Dim rowIndexes As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint1)
+        Dim selectedIDs As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint1)
 
-        If rowIndexes.Length = 1 Then
-            PrintReportForRange1(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes(0)))
+        If selectedIDs.Length = 1 Then
+            PrintReportForRange1(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], selectedIDs(0)))
         End If
     End Sub
 
@@ -322,23 +320,21 @@ Partial Public Class UsageReportForm2
     End Sub
 
     Private Sub PrintReportForRange1(ByVal queryResults As UsageQueries.QueryResultUsage())
-        Dim displayStart As DateTime = DateTime.Now
         Dim reportFolder As String = AppHelpers.CreateReportFolder()
         ' Each range has its own app setting for the report location, resolved through
         ' GetResourceLocation.
-        Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey1)
-        Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet1, reportFolder, reportPath)
+        Dim templatePath As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey1))
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet1, reportFolder, templatePath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub PrintTaskUsageForRange2()
-        Dim rowIndexes As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint2)
+        Dim selectedIDs As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint2)
 
-        If rowIndexes.Length = 1 Then
-            PrintReportForRange2(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes(0)))
+        If selectedIDs.Length = 1 Then
+            PrintReportForRange2(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], selectedIDs(0)))
         End If
     End Sub
 
@@ -347,21 +343,19 @@ Partial Public Class UsageReportForm2
     End Sub
 
     Private Sub PrintReportForRange2(ByVal queryResults As UsageQueries.QueryResultUsage())
-        Dim displayStart As DateTime = DateTime.Now
         Dim reportFolder As String = AppHelpers.CreateReportFolder()
-        Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey2)
-        Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet2, reportFolder, reportPath)
+        Dim templatePath As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey2))
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet2, reportFolder, templatePath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub PrintTaskUsageForRange3()
-        Dim rowIndexes As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint3)
+        Dim selectedIDs As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint3)
 
-        If rowIndexes.Length = 1 Then
-            PrintReportForRange3(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes(0)))
+        If selectedIDs.Length = 1 Then
+            PrintReportForRange3(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], selectedIDs(0)))
         End If
     End Sub
 
@@ -370,35 +364,31 @@ Partial Public Class UsageReportForm2
     End Sub
 
     Private Sub PrintReportForRange3(ByVal queryResults As UsageQueries.QueryResultUsage())
-        Dim displayStart As DateTime = DateTime.Now
         Dim reportFolder As String = AppHelpers.CreateReportFolder()
-        Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey3)
-        Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet3, reportFolder, reportPath)
+        Dim templatePath As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey3))
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet3, reportFolder, templatePath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
     End Sub
 
     Private Sub PrintTaskUsageForRange4()
-        Dim rowIndexes As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint4)
+        Dim selectedIDs As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.TaskIdColumnPrint4)
 
-        If rowIndexes.Length = 1 Then
-            PrintReportForRange4(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes(0)))
+        If selectedIDs.Length = 1 Then
+            PrintReportForRange4(CSObject(Of TaskRecord).[New]().GetActivityUsageBetween(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], selectedIDs(0)))
         End If
     End Sub
 
     Private Sub PrintActivityUsageForRange4()
-        Dim rowIndexes As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.ActivityIdColumnPrint4)
-        PrintReportForRange4(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], rowIndexes))
+        Dim selectedIDs As Int32() = AppHelpers.GetSelectedValueUsage(Me.dgvTaskValueUsage, EncodedStringTable.ActivityIdColumnPrint4)
+        PrintReportForRange4(CSObject(Of Activity).[New]().GetUsageForActivities(Me.dateTimePickerStart.[Value], Me.dateTimePickerEnd.[Value], selectedIDs))
     End Sub
 
     Private Sub PrintReportForRange4(ByVal queryResults As UsageQueries.QueryResultUsage())
-        Dim displayStart As DateTime = DateTime.Now
         Dim reportFolder As String = AppHelpers.CreateReportFolder()
-        Dim rawPath As String = ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey4)
-        Dim reportPath As String = AppHelpers.GetResourceLocation(rawPath)
-        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet4, reportFolder, reportPath)
+        Dim templatePath As String = AppHelpers.GetResourceLocation(ConfigurationManager.AppSettings(EncodedStringTable.ReportPathKey4))
+        Dim report As New UsageReport(Me.zedGraphControl2.GraphPane, queryResults, EncodedStringTable.ReportSheet4, reportFolder, templatePath)
         Dim fileName As String = report.GenerateReport()
 
         AppHelpers.DisplayPrintPreviewDialog(fileName)
