@@ -24,17 +24,17 @@ Public Class ErrorReportForm
     Dim productVersion As String = ""
     Dim osVersion As String = ""
     Dim runID As Integer
-    Dim closing_c As Boolean
+    Dim m_SkipSubmit As Boolean
 
 #Region "Properties"
     Public Property SkipSubmit() As Boolean
         Get
             ' The value is overwritten in form_Closing, so anything set here before the form
             ' closes is replaced.
-            Return closing_c
+            Return m_SkipSubmit
         End Get
         Set(ByVal value As Boolean)
-            closing_c = value
+            m_SkipSubmit = value
         End Set
     End Property
 
@@ -135,8 +135,6 @@ Public Class ErrorReportForm
             End If
 
         Catch ex As Exception
-            Dim message As String = ex.Message
-
         End Try
 
         ' An empty string means no case was obtained, and the caller skips submission.
@@ -194,7 +192,6 @@ Public Class ErrorReportForm
             result.Response.Close()
 
         Catch ex As Exception
-            Dim message As String = ex.Message
             ' Queued behind the status texts that the request callbacks posted.
             BeginInvoke(New MethodInvoker(AddressOf errorHandler))
         End Try
@@ -278,11 +275,6 @@ Public Class ErrorReportForm
                 Return
 
             Else
-                If streamItems.RequestData.Length > 1 Then
-                    Dim stringContent As String
-                    stringContent = streamItems.RequestData.ToString()
-
-                End If
                 responseStream.Close()
             End If
         Catch e As WebException
@@ -358,6 +350,6 @@ Public Class ErrorReportForm
 
     Private Sub form_Closing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs)
         ' After closing, SkipSubmit is always the inverse of the checkbox state.
-        closing_c = Not fullReportBtn.Checked
+        m_SkipSubmit = Not fullReportBtn.Checked
     End Sub
 End Class
