@@ -25,14 +25,13 @@ namespace AutoUpdateEXE
                 }
                 catch (Exception e)
                 {
-                    var error = e;
-                    throw error;
+                    throw e;
                 }
 
                 Process update = new Process();
                 update.StartInfo.FileName = args[1]; //Exe to update
                 update.StartInfo.WindowStyle = ProcessWindowStyle.Hidden;
-                bool started = update.Start(); //Start autoupdate
+                update.Start(); //Start autoupdate
 
                 // Blocks until the started executable exits, so HasExited is always true after
                 // this.
@@ -45,8 +44,7 @@ namespace AutoUpdateEXE
             }
             catch (Exception e)
             {
-                var error = e;
-                throw error;
+                throw e;
             }
         }
     }
