@@ -48,10 +48,8 @@ Public Class UsageReport
     End Sub
 
     Public Function GenerateReport() As String
-        Dim resultFile As String = ""
-
         ' zero out the results file
-        ReportFile = resultFile
+        ReportFile = ""
 
         ' remove all old files in the report folder
         DeleteOldFiles(Me.OutputFolder)
@@ -60,15 +58,15 @@ Public Class UsageReport
         Dim bitmapName As String = SaveGraphImage(Me.GraphBitmap, Me.OutputFolder)
 
         ' read the report template
-        Dim strCardFileContents As String = ReadTemplate(Me.TemplatePath)
+        Dim reportContents As String = ReadTemplate(Me.TemplatePath)
 
         'now perform the substitution of tags
-        strCardFileContents = BuildReportContents(strCardFileContents, TitleText, bitmapName, DailyUsage)
+        reportContents = BuildReportContents(reportContents, TitleText, bitmapName, DailyUsage)
 
         ' finally save the file
         ReportFile = System.IO.Path.Combine(Me.OutputFolder, _
             EncodedStringTable.da & System.DateTime.Now.Ticks & EncodedStringTable.ᠾ)
-        System.IO.File.WriteAllText(ReportFile, strCardFileContents)
+        System.IO.File.WriteAllText(ReportFile, reportContents)
 
 
         ' return the location of the file
@@ -81,13 +79,13 @@ Public Class UsageReport
 
     Private Function BuildReportContents(contents As String, title As String,
             graphPath As String, usageRows As UsageQueries.QueryResultUsage()) As String
-        Dim tempCardFileContents As String = contents
+        Dim reportContents As String = contents
 
         ' Fill in the title and the graph
-        tempCardFileContents = tempCardFileContents.Replace(EncodedStringTable.dd, _
+        reportContents = reportContents.Replace(EncodedStringTable.dd, _
             title)
 
-        tempCardFileContents = tempCardFileContents.Replace(EncodedStringTable.df, graphPath)
+        reportContents = reportContents.Replace(EncodedStringTable.df, graphPath)
 
         ' build the usage table
         Dim resultBuilder As New System.Text.StringBuilder
@@ -130,17 +128,16 @@ Public Class UsageReport
         resultBuilder.Append(EncodedStringTable.ᡊ)
         resultBuilder.Append(EncodedStringTable.ᡘ)
 
-        tempCardFileContents = tempCardFileContents.Replace(EncodedStringTable.ᡎ,
+        reportContents = reportContents.Replace(EncodedStringTable.ᡎ,
             resultBuilder.ToString)
 
-        Return tempCardFileContents
+        Return reportContents
     End Function
 
     ' read the report template
     Private Function ReadTemplate(templateFile As String) As String
         ' get all the text from the file
-        Dim fileContents As String = System.IO.File.ReadAllText(templateFile)
-        Return fileContents
+        Return System.IO.File.ReadAllText(templateFile)
     End Function
 
     ' Delete old files in the report folder
@@ -155,11 +152,10 @@ Public Class UsageReport
 
     ' Draw the graph to the report path, and return the path to the graph file
     Private Function SaveGraphImage(image As Bitmap, folder As String) As String
-        Dim fileDestination As String = ""
         Dim newFileName As String = System.DateTime.Now.Ticks _
             & EncodedStringTable.dq
-        fileDestination = Path.Combine(folder, newFileName)
-        image.Save(Path.Combine(folder, newFileName), _
+        Dim fileDestination As String = Path.Combine(folder, newFileName)
+        image.Save(fileDestination, _
             ImageFormat.Png)
         Return fileDestination
     End Function
