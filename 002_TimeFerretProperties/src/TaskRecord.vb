@@ -40,38 +40,38 @@ Public MustInherit Class TaskRecord
 	Public Function GetActivityUsageBetween(ByVal dateStart As Date, ByVal dateEnd As Date, ByVal activityID As Integer) As UsageQueries.QueryResultUsage()
 		' Each bound is a date format plus a suffix; these query strings and the parameter names
 		' must change together.
-		Dim start As String = dateStart.ToString(EncodedStringTable.ActivityUsageStartFormat) & EncodedStringTable.ActivityUsageStartSuffix
-		Dim ender As String = dateEnd.ToString(EncodedStringTable.ActivityUsageEndFormat) & EncodedStringTable.ActivityUsageEndSuffix
+		Dim startText As String = dateStart.ToString(EncodedStringTable.ActivityUsageStartFormat) & EncodedStringTable.ActivityUsageStartSuffix
+		Dim endText As String = dateEnd.ToString(EncodedStringTable.ActivityUsageEndFormat) & EncodedStringTable.ActivityUsageEndSuffix
 		Dim sqlQuery As String = EncodedStringTable.ActivityUsageQuery
 
 		Return CSDatabase.RunQuery(Of UsageQueries.QueryResultUsage)(sqlQuery, _
 											 EncodedStringTable.ActivityUsageActivityParam, activityID, _
-											 EncodedStringTable.ActivityUsageStartParam, start, _
-											 EncodedStringTable.ActivityUsageEndParam, ender)
+											 EncodedStringTable.ActivityUsageStartParam, startText, _
+											 EncodedStringTable.ActivityUsageEndParam, endText)
 	End Function
 
 	Public Function GetTaskUsageBetween(ByVal dateStart As Date, ByVal dateEnd As Date, ByVal task As Integer) As UsageQueries.QueryResultUsage()
-		Dim start As String = dateStart.ToString(EncodedStringTable.SingleTaskUsageStartFormat) & EncodedStringTable.SingleTaskUsageStartSuffix
-		Dim ender As String = dateEnd.ToString(EncodedStringTable.SingleTaskUsageEndFormat) & EncodedStringTable.SingleTaskUsageEndSuffix
+		Dim startText As String = dateStart.ToString(EncodedStringTable.SingleTaskUsageStartFormat) & EncodedStringTable.SingleTaskUsageStartSuffix
+		Dim endText As String = dateEnd.ToString(EncodedStringTable.SingleTaskUsageEndFormat) & EncodedStringTable.SingleTaskUsageEndSuffix
 		Dim sqlQuery As String = EncodedStringTable.SingleTaskUsageQuery
 
 		Return CSDatabase.RunQuery(Of UsageQueries.QueryResultUsage)(sqlQuery, _
-											 EncodedStringTable.SingleTaskUsageStartParam, start, _
-											 EncodedStringTable.SingleTaskUsageEndParam, ender, _
+											 EncodedStringTable.SingleTaskUsageStartParam, startText, _
+											 EncodedStringTable.SingleTaskUsageEndParam, endText, _
 											 EncodedStringTable.SingleTaskUsageTaskParam, task)
 	End Function
 
 	Public Function GetActivityTaskUsageBetween(ByVal dateStart As Date, ByVal dateEnd As Date, ByVal activityID As Integer, ByVal taskID As Integer) As UsageQueries.QueryResultUsage()
-		Dim start As String = dateStart.ToString(EncodedStringTable.ActivityTaskUsageStartFormat) & EncodedStringTable.ActivityTaskUsageStartSuffix
-		Dim ender As String = dateEnd.ToString(EncodedStringTable.ActivityTaskUsageEndFormat) & EncodedStringTable.ActivityTaskUsageEndSuffix
+		Dim startText As String = dateStart.ToString(EncodedStringTable.ActivityTaskUsageStartFormat) & EncodedStringTable.ActivityTaskUsageStartSuffix
+		Dim endText As String = dateEnd.ToString(EncodedStringTable.ActivityTaskUsageEndFormat) & EncodedStringTable.ActivityTaskUsageEndSuffix
 		Dim sqlQuery As String = EncodedStringTable.ActivityTaskUsageQuery
 
 		' Parameters bind by name, so each name must match a placeholder in
 		' ActivityTaskUsageQuery; their order here does not matter.
 		Dim parameters As New CSParameterCollection
 		parameters.Add(EncodedStringTable.ActivityTaskUsageActivityParam, activityID)
-		parameters.Add(EncodedStringTable.ActivityTaskUsageStartParam, start)
-		parameters.Add(EncodedStringTable.ActivityTaskUsageEndParam, ender)
+		parameters.Add(EncodedStringTable.ActivityTaskUsageStartParam, startText)
+		parameters.Add(EncodedStringTable.ActivityTaskUsageEndParam, endText)
 		parameters.Add(EncodedStringTable.ActivityTaskUsageTaskParam, taskID)
 
 		Return CSDatabase.RunQuery(Of UsageQueries.QueryResultUsage)(sqlQuery, parameters)
