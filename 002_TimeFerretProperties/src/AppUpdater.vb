@@ -111,7 +111,7 @@ Public Class AppUpdater
 
     'This method must be called to cancel an async download.
     Public Sub CancelDownload()
-        If (Not (_downloader) Is Nothing) Then
+        If _downloader IsNot Nothing Then
             ' Yes, a download is in progress, so use the CancelAsync method to cancel.
             _downloader.CancelAsync()
         End If
