@@ -3,14 +3,14 @@
 # tests under Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build 002_TimeFerretProperties/tests/TimeFerretProperties.Tests.vbproj -nologo -v q -clp:ErrorsOnly
+dotnet build TimeFerretProperties/tests/TimeFerretProperties.Tests.vbproj -nologo -v q -clp:ErrorsOnly
 [ "${1:-}" = test ] || exit 0
 
 runner="$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 log=$(mktemp)
 set +e
 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$runner" \
-    002_TimeFerretProperties/tests/bin/Debug/net48/TimeFerretProperties.Tests.dll -noshadow -parallel none -verbose > "$log" 2>&1
+    TimeFerretProperties/tests/bin/Debug/net48/TimeFerretProperties.Tests.dll -noshadow -parallel none -verbose > "$log" 2>&1
 status=$?
 set -e
 grep -v '\[STARTING\]\|\[FINISHED\]' "$log" || true
